@@ -7,16 +7,6 @@ Partial Public Class frmBombas
     ''' and diameter every time. The per-model values change only when BombaTipo matches one case
     ''' exactly, so a name that matches nothing leaves the previous model's figures in place.
     ''' </summary>
-    Dim LabHmin As String
-    Dim Labkw As String
-    Dim LabHmot As String
-    Dim LabHBomb As String
-    Dim LabHgrup As String
-    Dim LabPeso As String
-    Dim LabQmin As String
-    Dim LabQmax As String
-    Dim LabSaida As String
-    Dim LabDiam As String
 
     Friend WithEvents lbl9 As System.Windows.Forms.Label
     Friend WithEvents lblTipMot As System.Windows.Forms.Label

@@ -8,7 +8,6 @@ Module ModuloBombas
     Public Z, R As Int32
     Public Vert As Boolean
 
-    Public dt As DataTable
 
     ''' <summary>
     ''' Rebuilds dt as the curve for BombaFamilia. dt must already exist with "Qpont" and "Hpont"

@@ -223,6 +223,8 @@ Partial Public Class frmBombas
     ''' Releasing the button stops the hold timer. If b already reached 10, the hold has run the
     ''' search, so the click does nothing more.
     ''' </summary>
+    Dim b As Integer
+
     Private Sub btnPesquisa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPesquisa.Click
         PermitePesqAvanç = False
         Timer2.Stop()
