@@ -1319,11 +1319,11 @@ Public Class frmUtil
 
         PerdCarg = 0
 
-        ' cmbMatTub is a drop-down list, so after the check above its text is one of these three.
-        ' k/d is the relative roughness used in the loop.
+        ' "PVC" is the same in every language; the two steels are translated, so they are matched by
+        ' index, as in CargDiam. k/d is the relative roughness used in the loop.
         If cmbMatTub.Text = "PVC" Then k = 0.000025 'Material tubagem (PVC)
-        If cmbMatTub.Text = "Aço galvanizado" Then k = 0.000154  'Material tubagem (ferro galvanizado)
-        If cmbMatTub.Text = "Aço muito corroído" Then k = 0.0015  'Material tubagem (ferro muito corroído)
+        If cmbMatTub.Text = cmbMatTub.Items(1) Then k = 0.000154  'Material tubagem (ferro galvanizado)
+        If cmbMatTub.Text = cmbMatTub.Items(2) Then k = 0.0015  'Material tubagem (ferro muito corroído)
 
         stg = ""
 
