@@ -1605,7 +1605,7 @@ Public Class frmUtil
 
     End Sub
 
-    Private Sub cmbMatTub_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbMatTub.TextChanged
+    Private Sub cmbMatTub_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbMatTub.TextChanged, cmbMatTub.SelectedIndexChanged
         ValidaResult()
         ' Reloading the diameters drops any diameter already picked.
         Call CargDiam()
@@ -1616,7 +1616,7 @@ Public Class frmUtil
         Label14.Text = ""
     End Sub
 
-    Private Sub cmbMotor_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbMotor.TextChanged
+    Private Sub cmbMotor_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbMotor.TextChanged, cmbMotor.SelectedIndexChanged
         Call LimpaSecção()
         ' The section list depends on the motor, so it is rebuilt and old results cleared.
         Call CargCombSecção()
