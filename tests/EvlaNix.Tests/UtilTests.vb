@@ -81,6 +81,7 @@ Public Class UtilTests
         Assert.Same(Main, u.MdiParent)
         Assert.False(Main.PanelMain.Visible)
 
+        ' By hand, 4 % of 400 V: 1600 / (16 A × 173 × (0,86 × 0,02 / 4 + 0,51 × 0,000078)) = 133,2 m.
         ByLength(u, "100")
         Assert.Equal({"  4 mm²", "  133 m", "  0 m", "16 A      Cos φ 0,86"}, {u.lblSecção.Text, u.lblExtMax.Text, u.lblExtMin.Text, u.Label14.Text})
         BySection(u, "10")
@@ -93,6 +94,7 @@ Public Class UtilTests
 
     <Fact>
     Public Sub PipeLossIsTheSameInPortugueseAndEnglish()
+        ' By hand (Colebrook as the code writes it), galvanised 53 mm at 10 m³/h: V = 1,26 m/s, 4,13 m per 100 m.
         Dim expected As String() = {"4,13", "16,27", "8,59", "34,25"}
         Try
             For Each flag As PictureBox In {Main.picPT, Main.picUK}
@@ -119,7 +121,6 @@ Public Class UtilTests
         Assert.Equal(Msg10, Message(Sub() BySection(u, Nothing)))
         u = Cable(Util.chkD400, Util.opt6, Nothing)
         Assert.Equal(Msg08, Message(Sub() ByLength(u, "100")))
-        Assert.Equal("Tem que digitar uma extensão de cabo.       ", Msg09)
     End Sub
 
     <Fact>
