@@ -1319,11 +1319,11 @@ Public Class frmUtil
 
         PerdCarg = 0
 
-        ' cmbMatTub is a drop-down list, so after the check above its text is one of these three.
-        ' k/d is the relative roughness used in the loop.
+        ' "PVC" is the same in every language; the two steels are translated, so they are matched by
+        ' index, as in CargDiam. k/d is the relative roughness used in the loop.
         If cmbMatTub.Text = "PVC" Then k = 0.000025 'Material tubagem (PVC)
-        If cmbMatTub.Text = "Aço galvanizado" Then k = 0.000154  'Material tubagem (ferro galvanizado)
-        If cmbMatTub.Text = "Aço muito corroído" Then k = 0.0015  'Material tubagem (ferro muito corroído)
+        If cmbMatTub.Text = cmbMatTub.Items(1) Then k = 0.000154  'Material tubagem (ferro galvanizado)
+        If cmbMatTub.Text = cmbMatTub.Items(2) Then k = 0.0015  'Material tubagem (ferro muito corroído)
 
         stg = ""
 
@@ -1605,7 +1605,7 @@ Public Class frmUtil
 
     End Sub
 
-    Private Sub cmbMatTub_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbMatTub.TextChanged
+    Private Sub cmbMatTub_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbMatTub.TextChanged, cmbMatTub.SelectedIndexChanged
         ValidaResult()
         ' Reloading the diameters drops any diameter already picked.
         Call CargDiam()
@@ -1616,7 +1616,7 @@ Public Class frmUtil
         Label14.Text = ""
     End Sub
 
-    Private Sub cmbMotor_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbMotor.TextChanged
+    Private Sub cmbMotor_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbMotor.TextChanged, cmbMotor.SelectedIndexChanged
         Call LimpaSecção()
         ' The section list depends on the motor, so it is rebuilt and old results cleared.
         Call CargCombSecção()
