@@ -8,5 +8,4 @@ Module Pending
     Public Sub CriaImagemSubm1() : End Sub
     Public Sub CriaImagemVert1() : End Sub
     Public Sub CriaImagem2() : End Sub
-    Public Sub BF35SCaudAlt() : End Sub
 End Module
