@@ -4,5 +4,4 @@ Module Pending
     Public Sub CriaGraficoBomba() : End Sub
     Public Sub GraficoTotal() : End Sub
     Public Sub CriaGraficoBombaAvançada() : End Sub
-    Public Sub BF35SCaudAlt() : End Sub
 End Module
