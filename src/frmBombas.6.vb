@@ -263,12 +263,13 @@ Partial Public Class frmBombas
 
         End If
 
-        ' With no third option and options 1 and 2 both out of curve, the two go by efficiency.
-        ' (With a third option the three-candidate blocks above have already placed all three.)
+        ' This block runs after the three-candidate blocks. When options 1 and 2 are both out of
+        ' curve, it rewrites the first two places from those two alone, whatever option 3 is. The
+        ' third place keeps what an earlier block set.
         If ForaCurva1 = True _
             And Ef1 <> 0 _
             And ForaCurva2 = True _
-            And Ef2 <> 0 And MelhorBombaOpção3 = "" Then
+            And Ef2 <> 0 Then
 
             If Ef1 > Ef2 Then
                 MelhorBombaOpçãoReal1 = MelhorBombaOpção1

@@ -243,16 +243,16 @@ Public Class SearchTests
     ''' is (BF5.5S starts at 1500, BF10S at 2000), so it comes first whatever the efficiencies.
     ''' </summary>
     <Theory>
-    <InlineData(3000, "BF5.5S8", "BF4S10", "BF10S6")>
-    <InlineData(1200, "BF4S10", "BF5.5S8", "BF10S6")>
-    Public Sub OptionsAreOrderedInCurveFirstThenByEfficiency(flow As Integer, first As String, second As String, third As String)
+    <InlineData(3000, "BF10S6", "BF5.5S8", "BF4S10", "BF5.5S8", "BF4S10", "BF10S6")>
+    <InlineData(1200, "BF4S10", "BF10S6", "BF5.5S8", "BF4S10", "BF5.5S8", "BF10S6")>
+    Public Sub OptionsAreOrderedInCurveFirstThenByEfficiency(flow As Integer, found1 As String, found2 As String, found3 As String, first As String, second As String, third As String)
         Dim f As frmBombas = Start()
+        Dim heads As New Dictionary(Of String, Decimal) From {{"BF4S10", 41}, {"BF5.5S8", 42}, {"BF10S6", 43}}
         Caud = flow
-        MelhorBombaOpção1 = "BF10S6" : MelhorBombaOpção2 = "BF5.5S8" : MelhorBombaOpção3 = "BF4S10"
-        MelhorAlturaOpção1 = 43 : MelhorAlturaOpção2 = 42 : MelhorAlturaOpção3 = 41
+        MelhorBombaOpção1 = found1 : MelhorBombaOpção2 = found2 : MelhorBombaOpção3 = found3
+        MelhorAlturaOpção1 = heads(found1) : MelhorAlturaOpção2 = heads(found2) : MelhorAlturaOpção3 = heads(found3)
         f.AtribuirOrdem()
         Assert.Equal({first, second, third}, {MelhorBombaOpçãoReal1, MelhorBombaOpçãoReal2, MelhorBombaOpçãoReal3})
-        Dim heads As New Dictionary(Of String, Decimal) From {{"BF4S10", 41}, {"BF5.5S8", 42}, {"BF10S6", 43}}
         Assert.Equal({heads(first), heads(second), heads(third)}, {MelhorAlturaOpçãoReal1, MelhorAlturaOpçãoReal2, MelhorAlturaOpçãoReal3})
     End Sub
 
