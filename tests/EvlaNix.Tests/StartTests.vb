@@ -10,10 +10,10 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub StartsBehindTheCheckWithTheSubmersibleFamilies()
+    Public Sub StartsBehindTheCheckInPortuguese()
         Dim f As frmBombas = Main
         Assert.True(f.Visible)
-        Assert.Equal("BF1.5S", f.lbl1.Text)
+        Assert.Equal("Sair", f.Label30.Text)
     End Sub
 
 End Class
