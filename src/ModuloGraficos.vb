@@ -100,21 +100,11 @@ Module ModuloGraficos
         frmBombas.PictureBox1.Visible = Subm
         frmBombas.picBombVert.Visible = Vert
 
-        ' Grid of Pic1: EspQ divisions over 300 px, EspH over 451 px, 1:1 as the mouse readout reads
-        ' it (a larger Pic1 keeps the rest blank).
-        Using Bmp As New Bitmap(frmBombas.Pic1.Width, frmBombas.Pic1.Height), G As Graphics = Graphics.FromImage(Bmp)
-            G.Clear(frmBombas.Pic1.BackColor)
-            For k As Integer = 0 To EspQ
-                G.DrawLine(If(k Mod Q = 0, Pens.LightSteelBlue, Pens.Lavender), CSng(k * 300 / EspQ), 0, CSng(k * 300 / EspQ), 451)
-            Next
-            For k As Integer = 0 To EspH
-                G.DrawLine(If(k Mod L = 0, Pens.LightSteelBlue, Pens.Lavender), 0, CSng(451 - k * 451 / EspH), 300, CSng(451 - k * 451 / EspH))
-            Next
-            G.DrawRectangle(Pens.SteelBlue, 0, 0, 300, 450)
-            IO.Directory.CreateDirectory(Application.StartupPath & "\ImgTemp")
-            Using Fs As New IO.FileStream(Grelha, IO.FileMode.Create)
-                Bmp.Save(Fs, Imaging.ImageFormat.Jpeg)
-            End Using
+        ' Grid of Pic1, written beside the program (LoadMe deletes it at start).
+        frmBombas.Pic1.Size = New Size(301, 451)
+        IO.Directory.CreateDirectory(Application.StartupPath & "\ImgTemp")
+        Using Bmp As Bitmap = Grade(), Fs As New IO.FileStream(Grelha, IO.FileMode.Create)
+            Bmp.Save(Fs, Imaging.ImageFormat.Jpeg)
         End Using
 
         ' Axis numbers around Pic1, on Panel1: heads left, m³/h and L/s below.
@@ -150,7 +140,7 @@ Module ModuloGraficos
     ''' Pic2 is made taller for vertical pumps.
     ''' </summary>
     Private Sub CriaInset()
-        frmBombas.Pic2.Height = If(Vert, 205, 172)
+        frmBombas.Pic2.Size = New Size(252, If(Vert, 205, 172))
         Dim X0 As Single = If(Vert, 15, 20), Larg As Single = If(Vert, 175, 150)
         Dim Zeros() As Single = If(Vert, {97.0F, 187.0F}, {150.0F})
         Dim Banda As Single = If(Vert, 60, 96), Linha As Single = Banda / EspHAndar
@@ -221,11 +211,37 @@ Module ModuloGraficos
         End If
     End Sub
 
-    ''' <summary>The grid written by CriaImagem, read through a stream so the file stays free.</summary>
-    Private Function LerGrelha() As Bitmap
-        Using Fs As New IO.FileStream(Grelha, IO.FileMode.Open, IO.FileAccess.Read), Img As Image = Image.FromStream(Fs)
-            Return New Bitmap(Img)
+    ''' <summary>
+    ''' The grid: EspQ divisions over 300 px and EspH over 451 px, 1:1 as the mouse readout and the
+    ''' point tables read it (Pic1 keeps its designed size, which Mono's font scaling would enlarge).
+    ''' </summary>
+    Private Function Grade() As Bitmap
+        Dim Bmp As New Bitmap(frmBombas.Pic1.Width, frmBombas.Pic1.Height)
+        Using G As Graphics = Graphics.FromImage(Bmp)
+            G.Clear(frmBombas.Pic1.BackColor)
+            For k As Integer = 0 To EspQ
+                G.DrawLine(If(k Mod Q = 0, Pens.LightSteelBlue, Pens.Lavender), CSng(k * 300 / EspQ), 0, CSng(k * 300 / EspQ), 451)
+            Next
+            For k As Integer = 0 To EspH
+                G.DrawLine(If(k Mod L = 0, Pens.LightSteelBlue, Pens.Lavender), 0, CSng(451 - k * 451 / EspH), 300, CSng(451 - k * 451 / EspH))
+            Next
+            G.DrawRectangle(Pens.SteelBlue, 0, 0, 300, 450)
         End Using
+        Return Bmp
+    End Function
+
+    ''' <summary>
+    ''' The grid written by CriaImagem, read through a stream so the file stays free. Should the file
+    ''' be gone or unreadable (another copy of the program in the same folder), the grid is drawn again.
+    ''' </summary>
+    Private Function LerGrelha() As Bitmap
+        Try
+            Using Fs As New IO.FileStream(Grelha, IO.FileMode.Open, IO.FileAccess.Read), Img As Image = Image.FromStream(Fs)
+                Return New Bitmap(Img)
+            End Using
+        Catch ex As Exception
+            Return Grade()
+        End Try
     End Function
 
     Private Sub MostraPic1(Bmp As Bitmap)
