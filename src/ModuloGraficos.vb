@@ -95,6 +95,7 @@ Module ModuloGraficos
     ''' per-stage inset as Pic2.Image.
     ''' </summary>
     Public Sub CriaImagem()
+        ' The inset's Pontos* and list routines overwrite the shared Z, R and D: they are put back.
         Dim Z0 As Integer = Z, R0 As Integer = R, D0 As Decimal = D
         CarregElemBomba()
         frmBombas.PictureBox1.Visible = Subm
