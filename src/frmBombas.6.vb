@@ -518,7 +518,7 @@ Partial Public Class frmBombas
 
             End If
 
-            btnPreço.Visible = False
+            btnPreço.Visible = AcessaDados Or AcessaPreçosTxt
             ' The price panel appears only when price display is enabled. Label37 is shown only
             ' for the BF120S family.
             If ShowPreço Then PanelPreços.Visible = True
