@@ -134,7 +134,7 @@ Module ModuloPreços
                     Next
                     If stg <> "" Then .ComboBox1.Items.Add(stg)
                     ' Skip the two discount fields to reach the next record.
-                    I = I + 9
+                    I = I + 10
                 Loop
             End With
         End If

@@ -15,7 +15,7 @@ Partial Public Class frmBombas
     Friend WithEvents btnPMenos As System.Windows.Forms.Button
     Friend WithEvents btnPLimpa As System.Windows.Forms.Button
 
-    Private Sub ComboBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.TextChanged
+    Private Sub ComboBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.TextChanged, ComboBox1.SelectedIndexChanged
         Dim myCmd As OleDbCommand
         Dim myCnx As OleDbConnection
         Dim myReader As OleDbDataReader
