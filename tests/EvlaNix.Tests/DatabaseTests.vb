@@ -27,6 +27,7 @@ Public Class DatabaseTests
         If Adm.MdiParent IsNot Nothing Then Adm.Dispose()
         If File.Exists(BaseDados) Then File.Delete(BaseDados)
         UsePreçosBf()
+        RemovePreçosBf()
     End Sub
 
     Private ReadOnly Property Adm As frmPreços

@@ -28,6 +28,15 @@ Public Module PriceHelpers
         CarregaClientes()
     End Sub
 
+    ''' <summary>
+    ''' Takes the file away again once it is read, so that nothing stays in the test host's folder;
+    ''' the program keeps the prices it read (Preços.bf mode) for the tests that follow.
+    ''' </summary>
+    Public Sub RemovePreçosBf()
+        Dim bf As String = Path.Combine(Application.StartupPath, "Preços.bf")
+        If File.Exists(bf) Then File.SetAttributes(bf, FileAttributes.Normal) : File.Delete(bf)
+    End Sub
+
     ''' <summary>Runs Debian's sqlite3 on a database file with the given dot-commands and SQL.</summary>
     Public Function Sqlite3(db As String, ParamArray comandos() As String) As String
         Dim info As New ProcessStartInfo("sqlite3", """" & db & """ " & String.Join(" ", comandos.Select(Function(c) """" & c & """")))
@@ -105,9 +114,14 @@ Public Module PriceHelpers
 End Module
 
 Public Class PriceTests
+    Implements IDisposable
 
     Public Sub New()
         UsePreçosBf()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        RemovePreçosBf()
     End Sub
 
     <Fact>
