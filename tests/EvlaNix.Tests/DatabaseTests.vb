@@ -3,7 +3,7 @@ Imports System.Reflection
 ''' <summary>
 ''' Each test runs in a folder holding the database made from the shipped SQL, under the name that
 ''' CarregaBD checks (a file literally named so in the current folder); afterwards the database is
-''' gone and the shipped Adm.bf is back in use.
+''' gone and the prices of the shipped Preços.bf are back in use.
 ''' </summary>
 Public Class DatabaseTests
     Implements IDisposable
@@ -130,7 +130,8 @@ Public Class DatabaseTests
 
     <Fact>
     Public Sub CompileWritesAPreçosBfThatThePanelReadsBackWithTheSamePrices()
-        Sqlite3(BaseDados, ".parameter set @preco 701.25", "UPDATE TabPreçosBombas SET B4P = @preco WHERE Bomba = 'BF4S25' AND Mater = '304'")
+        Sqlite3(BaseDados, ".parameter set @preco 701.25", ".parameter set @bomba 'BF4S25'", ".parameter set @mater '304'",
+                "UPDATE TabPreçosBombas SET B4P = @preco WHERE Bomba = @bomba AND Mater = @mater")
         OpenAdministration()
         Assert.StartsWith("O ficheiro 'Preços.bf' será criado", Answer(Sub() Adm.tsbtnCompil.PerformClick()))
         Adm.tsbtnVoltar.PerformClick()
