@@ -4,6 +4,12 @@ Imports System.Reflection
 ''' The utilities form (J13), reached from the main window's Label29: cable section and pipe friction loss.
 ''' </summary>
 Public Class UtilTests
+    Implements IDisposable
+
+    ''' <summary>Each test goes back to the main window (Label28), so that the next one starts there.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Click(Main.Label28)
+    End Sub
 
     Private ReadOnly Property Util As frmUtil
         Get
