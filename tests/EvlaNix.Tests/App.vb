@@ -46,6 +46,28 @@ Public Module App
         Return target.GetType().GetField(name, Flags).GetValue(target)
     End Function
 
+    ''' <summary>
+    ''' Runs a step that may show MsgBoxes, answers each with the given button and returns the first
+    ''' one's text (Nothing when none showed). Mono's MsgBox is a MessageBoxForm among the open forms.
+    ''' </summary>
+    Public Function Answer(stepToRun As Action, Optional button As DialogResult = DialogResult.OK) As String
+        Dim text As String = Nothing
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each box As Form In Application.OpenForms
+                                   If box.GetType().Name = "MessageBoxForm" Then
+                                       If text Is Nothing Then text = CStr(box.GetType().GetField("msgbox_text", Flags).GetValue(box))
+                                       box.DialogResult = button
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        stepToRun()
+        t.Dispose()
+        Return text
+    End Function
+
     ''' <summary>Starts the program's exe under Mono, as the README does, and waits for it to end.</summary>
     Public Function RunProgram(Optional arguments As String = "") As Process
         Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "EvlaNix.exe")

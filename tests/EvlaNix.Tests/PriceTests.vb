@@ -49,38 +49,12 @@ Public Module PriceHelpers
         Return saída
     End Function
 
-    ''' <summary>
-    ''' Runs an action that shows a MsgBox, answers the box with the given button and returns its
-    ''' text (Nothing when no box came).
-    ''' </summary>
-    Public Function Answer(action As Action, Optional button As DialogResult = DialogResult.OK) As String
-        Dim text As String = Nothing
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each fm As Form In Application.OpenForms
-                                   If fm.GetType().Name = "MessageBoxForm" Then
-                                       t.Stop()
-                                       text = CStr(fm.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(fm))
-                                       fm.DialogResult = button
-                                       Exit For
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        action()
-        t.Stop()
-        t.Dispose()
-        Return text
-    End Function
-
     ''' <summary>Clicks the family, then the model, as a user does; the price panel starts hidden.</summary>
     Public Sub ShowModel(família As String, modelo As String)
         Dim f As frmBombas = Main
         Subm = família.EndsWith("S") : Vert = Not Subm
         Run(f, "btnVoltar_Click", f, EventArgs.Empty)
         ClickLabel(família)
-        ' Fills the model labels (CriaImagem does this once the charts land).
-        CarregElemBomba()
         ClickLabel(modelo)
     End Sub
 

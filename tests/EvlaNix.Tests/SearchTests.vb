@@ -7,26 +7,6 @@ Imports System.Reflection
 ''' </summary>
 Public Class SearchTests
 
-    ''' <summary>Runs a step; closes the MsgBoxes it shows and returns the first one's text (Nothing when none shows).</summary>
-    Private Shared Function Message(stepToRun As Action) As String
-        Dim text As String = Nothing
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick,
-            Sub()
-                For Each box As Form In Application.OpenForms
-                    If box.GetType().Name = "MessageBoxForm" Then
-                        If text Is Nothing Then text = CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box))
-                        box.Close()
-                        Exit For
-                    End If
-                Next
-            End Sub
-        timer.Start()
-        stepToRun()
-        timer.Dispose()
-        Return text
-    End Function
-
     ''' <summary>Back to the start page in the given mode, as a user would leave any earlier page.</summary>
     Private Shared Function Start(Optional vertical As Boolean = False) As frmBombas
         Dim f As frmBombas = Main
@@ -46,7 +26,7 @@ Public Class SearchTests
         f.txtAltura.Text = head
         f.txtSaida.Text = outlet
         Enter(f.txtmh, flow)
-        Return Message(AddressOf f.btnPesquisa.PerformClick)
+        Return Answer(AddressOf f.btnPesquisa.PerformClick)
     End Function
 
     <Fact>
@@ -102,7 +82,7 @@ Public Class SearchTests
     <InlineData(True, "0", "15", "60", "Msg04")>
     <InlineData(True, "0", "3", "300", "Msg01")>
     <InlineData(True, "7", "3", "60", "Msg05")>
-    Public Sub FlowOrHeadPastTheRangeGivesItsMessage(vertical As Boolean, head As String, flow As String, outlet As String, expected As String)
+    Public Sub FlowOrHeadPastTheRangeGivesItsAnswer(vertical As Boolean, head As String, flow As String, outlet As String, expected As String)
         Dim f As frmBombas = Start(vertical)
         Dim text As String = Search(f, head, flow, outlet)
         Assert.StartsWith(CStr(GetType(frmBombas).Assembly.GetType("EvlaNix.Module_Idiomas").GetField(expected).GetValue(Nothing)), text)
@@ -124,7 +104,7 @@ Public Class SearchTests
     Public Sub LetterInAFlowBoxGivesMsg06AndIsCut()
         Dim f As frmBombas = Start()
         Enter(f.txtlmin, "6")
-        Assert.Equal(Msg06, Message(Sub() f.txtlmin.Text = "6x"))
+        Assert.Equal(Msg06, Answer(Sub() f.txtlmin.Text = "6x"))
         Assert.Equal("6", f.txtlmin.Text)
         Assert.Equal("360", f.txtLitHora.Text)
     End Sub
@@ -139,7 +119,7 @@ Public Class SearchTests
         Enter(f.txtmh, flow)
         Dim b As FieldInfo = GetType(frmBombas).GetField("b", BindingFlags.Instance Or BindingFlags.NonPublic)
         b.SetValue(f, 9)
-        Assert.Null(Message(Sub() Run(f, "Timer2_Tick", f.Timer2, EventArgs.Empty)))
+        Assert.Null(Answer(Sub() Run(f, "Timer2_Tick", f.Timer2, EventArgs.Empty)))
         b.SetValue(f, 0) ' as the next press's MouseDown does; btnPesquisa_Click ignores clicks while it stays 10
         Return f
     End Function

@@ -26,23 +26,6 @@ Public Class UtilTests
         Application.DoEvents()
     End Sub
 
-    ''' <summary>Runs a step that shows a MsgBox, presses its OK and returns its text (Nothing if none showed).</summary>
-    Private Shared Function Message(stepToRun As Action) As String
-        Dim text As String = Nothing
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               Dim box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
-                               If box Is Nothing Then Return
-                               t.Stop()
-                               text = CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box))
-                               box.Controls.OfType(Of Button)().First().PerformClick()
-                           End Sub
-        t.Start()
-        stepToRun()
-        t.Stop()
-        Return text
-    End Function
-
     ''' <summary>Opens the utilities and sets start type, cable size and motor.</summary>
     Private Function Cable(start As CheckBox, size As RadioButton, motor As String) As frmUtil
         Click(Main.Label29)
@@ -120,24 +103,24 @@ Public Class UtilTests
     End Sub
 
     <Fact>
-    Public Sub CableMissingChoiceGivesItsMessage()
+    Public Sub CableMissingChoiceGivesItsAnswer()
         Dim u As frmUtil = Cable(Util.chkD400, Util.opt6, "10.0hp    7.5kw")
-        Assert.Equal(Msg09, Message(Sub() ByLength(u, "")))
+        Assert.Equal(Msg09, Answer(Sub() ByLength(u, "")))
         Assert.Equal("", u.lblSecção.Text)
-        Assert.Equal(Msg10, Message(Sub() BySection(u, Nothing)))
+        Assert.Equal(Msg10, Answer(Sub() BySection(u, Nothing)))
         u = Cable(Util.chkD400, Util.opt6, Nothing)
-        Assert.Equal(Msg08, Message(Sub() ByLength(u, "100")))
+        Assert.Equal(Msg08, Answer(Sub() ByLength(u, "100")))
     End Sub
 
     <Fact>
     Public Sub CableSectionAndRunLimitsGiveTheirMessages()
         Dim u As frmUtil = Cable(Util.chkD400, Util.opt8, "200hp    150kw")
-        Assert.Equal(Msg11, Message(Sub() ByLength(u, "500")))
+        Assert.Equal(Msg11, Answer(Sub() ByLength(u, "500")))
         Assert.StartsWith("  618,18", u.lblSecção.Text)
         Assert.Equal("", u.lblExtMax.Text)
 
         u = Cable(Util.chkD400, Util.opt6, "10.0hp    7.5kw")
-        Assert.Equal(Msg12, Message(Sub() BySection(u, "70")))
+        Assert.Equal(Msg12, Answer(Sub() BySection(u, "70")))
         Assert.Equal({"  2000 m", "  1507 m"}, {u.lblExtMax.Text, u.lblExtMin.Text})
     End Sub
 
@@ -175,7 +158,7 @@ Public Class UtilTests
         Assert.Equal({"9,000", "150,000"}, {u.txtQmh.Text, u.txtQlm.Text})
         u.txtQmh.Focus()
         Application.DoEvents()
-        Assert.Equal(Msg06, Message(Sub() u.txtQmh.Text = "36x"))
+        Assert.Equal(Msg06, Answer(Sub() u.txtQmh.Text = "36x"))
         Assert.Equal({"36", "600,000", "10,000"}, {u.txtQmh.Text, u.txtQlm.Text, u.txtQls.Text})
     End Sub
 
@@ -191,13 +174,13 @@ Public Class UtilTests
     End Sub
 
     <Fact>
-    Public Sub PipeMissingOrExcessiveGivesItsMessage()
+    Public Sub PipeMissingOrExcessiveGivesItsAnswer()
         Click(Main.Label29)
         Dim u As frmUtil = Util
         u.cmbMatTub.SelectedIndex = -1
-        Assert.Equal(Msg07, Message(Sub() Run(u, "cmbDiam_Click", u.cmbDiam, EventArgs.Empty)))
-        Assert.Equal(Msg13, Message(Sub() Pipe(1, "10", "")))
-        Assert.Equal(Msg14, Message(Sub() Pipe(0, "5", "100", 0)))
+        Assert.Equal(Msg07, Answer(Sub() Run(u, "cmbDiam_Click", u.cmbDiam, EventArgs.Empty)))
+        Assert.Equal(Msg13, Answer(Sub() Pipe(1, "10", "")))
+        Assert.Equal(Msg14, Answer(Sub() Pipe(0, "5", "100", 0)))
         Assert.Equal({"", ""}, {u.lblResult.Text, u.lblVelc.Text})
     End Sub
 
