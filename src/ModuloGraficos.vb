@@ -98,6 +98,9 @@ Module ModuloGraficos
         ' The inset's Pontos* and list routines overwrite the shared Z, R and D: they are put back.
         Dim Z0 As Integer = Z, R0 As Integer = R, D0 As Decimal = D
         CarregElemBomba()
+        ' Advanced search: the scale fits the pump, whose highest head is the NTurbMax curve at zero
+        ' flow (DadosBombasAvançadas has set AltCaudZero), and the requested head, 10 m a grid line.
+        If PermitePesqAvanç Then Hmax = Math.Ceiling(Math.Max(AltCaudZero * NTurbMax, Val(frmBombas.txtAltura.Text)) / (EspH * 10)) * EspH * 10
         frmBombas.PictureBox1.Visible = Subm
         frmBombas.picBombVert.Visible = Vert
 
@@ -296,8 +299,8 @@ Module ModuloGraficos
 
     ''' <summary>
     ''' Advanced search: the area for NTurbMax stages, then for I = 1 (NTurbMax) and I = 2 (NTurb,
-    ''' highlighted) the low-flow and the working curve, and the requested point. Hmax stays the
-    ''' one CarregElemBomba set, so the mouse readout matches; heads above it are clipped.
+    ''' highlighted) the low-flow and the working curve, and the requested point, on the Hmax that
+    ''' CriaImagem fitted to the pump, which the mouse readout reads too.
     ''' </summary>
     Public Sub CriaGraficoBombaAvançada()
         Dim Bmp As Bitmap = LerGrelha()

@@ -125,21 +125,32 @@ Public Class ChartTests
     End Sub
 
     <Fact>
-    Public Sub AdvancedSearchDrawsBothCurves()
+    Public Sub AdvancedSearchDrawsBothCurvesOnAScaleThatFitsThem()
         Dim f As frmBombas = Inicio(False)
-        f.txtmh.Focus() : f.txtmh.Text = "3" : f.txtAltura.Text = "400"
+        f.txtmh.Focus() : f.txtmh.Text = "2,5" : f.txtAltura.Text = "480"
         ' What Timer2_Tick does after 5 s of holding btnPesquisa (the hold gate stays closed here).
         Caudal = True
         Contador(f, 9)
         Run(f, "Timer2_Tick", f, EventArgs.Empty)
-        Assert.Equal("BF5.5S95", f.Label4.Text)
-        Assert.Equal(480D, Hmax)
+        Assert.Equal("BF4S164", f.Label4.Text)
+        Assert.Equal(0D, Hmax Mod (EspH * 10)) ' round axis numbers
+        Dim Y As Double = 451 - 480 * 451 / Hmax ' the requested point
+        Assert.InRange(Y, 0, 451)
+        Assert.True(Perto(f.Pic1.Image, 2.5 * 300 / Qmax, Y, Color.DarkRed))
+        I = 1 : PontosCurvasPequenasAvançadas() ' NTurbMax at zero flow: the highest head drawn
+        Assert.InRange(CDbl(dt.Rows(0)("Hpont")), 0, 451)
         For Each Curva In {(1, Color.SteelBlue), (2, Color.Red)} ' NTurbMax, NTurb
             I = Curva.Item1
             PontosCurvasGrandesAvançadas()
+            Assert.InRange(CDbl(dt.Rows(0)("Hpont")), 0, 451)
             Dim P As DataRow = dt.Rows(dt.Rows.Count - 2)
             Assert.True(Perto(f.Pic1.Image, CDbl(P("Qpont")), CDbl(P("Hpont")), Curva.Item2))
         Next
+        ' The mouse readout over the red curve gives that curve's head.
+        Dim R As DataRow = dt.Rows(1)
+        Run(f, "Pic1_MouseMove", f.Pic1, New MouseEventArgs(MouseButtons.None, 0, CInt(R("Qpont")), CInt(R("Hpont")), 0))
+        Dim Altura As Double = (451 - CDbl(R("Hpont"))) * Hmax / 451
+        Assert.InRange(Val(f.lblAlt.Text.Replace(",", ".")), Altura - 5, Altura + 5)
     End Sub
 
 End Class
