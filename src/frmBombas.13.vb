@@ -404,8 +404,9 @@ Partial Public Class frmBombas
         If PermitePesqAvanç = False Then PrintDialog.Document = PrintDocument1 Else PrintDialog.Document = PrintDocument2
         Dim dlgResult As DialogResult = PrintDialog.ShowDialog
         ' Choosing "print to file" saves an image instead of printing. PrintDocument1 serves the
-        ' standard search and PrintDocument2 the advanced one.
-        If PrintDialog.PrintToFile = True Then
+        ' standard search and PrintDocument2 the advanced one. Mono keeps the tick in the document's
+        ' printer settings, where only OK writes it.
+        If PrintDialog.PrintToFile = True Or (dlgResult = Windows.Forms.DialogResult.OK And PrintDialog.Document.PrinterSettings.PrintToFile) Then
             PrintDialog.Dispose()
             stg = BombaFamilia
             ' The Mid$ statement replaces the first dot in place, so "BF1.5S" becomes "BF1,5S" in

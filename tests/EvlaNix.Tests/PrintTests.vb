@@ -1,8 +1,9 @@
+Imports System.Reflection
+
 ''' <summary>
 ''' J14: lblPrint's page saved as a picture (CriaImagemSubm1 / CriaImagemVert1 / CriaImagem2 at
 ''' CaminhoFile) and printed (PrintDocument1 / PrintDocument2) on the virtual PDF printer, whose pages
-''' land in $HOME/PDF. The PrintDialog and SaveFileDialog of lblPrint_Click are not opened: the tests
-''' call what it calls after them.
+''' land in $HOME/PDF. Each goes through lblPrint_Click, its two dialogs answered as a user would.
 ''' </summary>
 Public Class PrintTests
 
@@ -29,12 +30,41 @@ Public Class PrintTests
         Return f
     End Function
 
-    Private Function Guarda(nome As String, routine As Action) As Bitmap
+    ''' <summary>
+    ''' lblPrint_Click with its dialogs answered: "Print to file" ticked or not, OK, then SaveFileDialog1
+    ''' given the file (Nothing: Cancel). True when SaveFileDialog1 opened.
+    ''' </summary>
+    Private Function Imprimir(f As frmBombas, paraFicheiro As Boolean, ficheiro As String) As Boolean
+        Dim guardar As Boolean = False
+        Dim Botão = Function(nome As String) CType(GetType(FileDialog).GetField(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f.SaveFileDialog1), Button)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each w As Form In Application.OpenForms
+                                   If w.Visible And w.Text = "Print" Then ' Mono's PrintDialog: the box is in its first group
+                                       w.Controls(0).Controls.OfType(Of CheckBox)().First().Checked = paraFicheiro
+                                       CType(w.AcceptButton, Button).PerformClick()
+                                   ElseIf w.Visible And w.Modal Then ' SaveFileDialog1, or any other dialog: Cancel
+                                       guardar = w.Text = f.SaveFileDialog1.Title
+                                       If Not guardar Or ficheiro Is Nothing Then w.DialogResult = DialogResult.Cancel : Exit For
+                                       Botão("openSaveButton").Parent.Controls.OfType(Of ComboBox)().First(Function(c) c.Text.StartsWith(S48)).Text = ficheiro
+                                       Botão("openSaveButton").PerformClick()
+                                   Else
+                                       Continue For
+                                   End If
+                                   Exit For
+                               Next
+                           End Sub
+        t.Start()
+        Run(f, "lblPrint_Click", f.lblPrint, EventArgs.Empty)
+        t.Dispose()
+        Return guardar
+    End Function
+
+    Private Function Guarda(f As frmBombas, nome As String) As Bitmap
         Directory.CreateDirectory(Pasta)
-        CaminhoFile = Path.Combine(Pasta, nome)
-        File.Delete(CaminhoFile)
-        routine()
-        Using s As New MemoryStream(File.ReadAllBytes(CaminhoFile))
+        File.Delete(Path.Combine(Pasta, nome))
+        Assert.True(Imprimir(f, True, Path.Combine(Pasta, nome)))
+        Using s As New MemoryStream(File.ReadAllBytes(Path.Combine(Pasta, nome)))
             Return New Bitmap(s)
         End Using
     End Function
@@ -50,11 +80,11 @@ Public Class PrintTests
     End Function
 
     ' Prints the document and returns the text of the PDF page that cups-pdf writes for it.
-    Private Function Imprime(doc As System.Drawing.Printing.PrintDocument, título As String) As String
+    Private Function Imprime(f As frmBombas, título As String) As String
         Dim saída As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
         Directory.CreateDirectory(saída)
         Dim antes As New HashSet(Of String)(Directory.GetFiles(saída, "*.pdf"))
-        doc.Print()
+        Assert.False(Imprimir(f, False, Nothing))
         For t = 1 To 60
             Threading.Thread.Sleep(500)
             For Each pdf In Directory.GetFiles(saída, "*.pdf")
@@ -79,7 +109,7 @@ Public Class PrintTests
     Public Sub SavesThePageAsJpegOrGifByTheExtension()
         Try
             Dim f As frmBombas = Submersível()
-            Dim jpg As Bitmap = Guarda("subm.jpg", AddressOf CriaImagemSubm1)
+            Dim jpg As Bitmap = Guarda(f, "subm.jpg")
             Assert.Equal(Imaging.ImageFormat.Jpeg.Guid, jpg.RawFormat.Guid)
             Assert.Equal(New Size(LargPágina, AltPágina), jpg.Size)
             Assert.True(TemTexto(jpg, New Rectangle(40, 30, 300, 30)), "title")
@@ -89,12 +119,12 @@ Public Class PrintTests
             f.txtmh.Text = "5" : f.txtLitHora.Text = "5000" : f.txtSaida.Text = "60" : f.txtAltura.Text = "1"
             f.BotãoPesquisar()
             Run(f, "txtOp1_MouseClick", f.txtOp1, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
-            Dim gif As Bitmap = Guarda("vert.GIF", AddressOf CriaImagemVert1)
+            Dim gif As Bitmap = Guarda(f, "vert.GIF")
             Assert.Equal(Imaging.ImageFormat.Gif.Guid, gif.RawFormat.Guid)
             Assert.True(TemTexto(gif, New Rectangle(40, 750, 700, 100)), "selected point and table")
 
-            Avançada()
-            Dim avanç As Bitmap = Guarda("avançada.jpg", AddressOf CriaImagem2)
+            f = Avançada()
+            Dim avanç As Bitmap = Guarda(f, "avançada.jpg")
             Assert.True(TemTexto(avanç, New Rectangle(40, 30, 300, 30)), "title")
             Assert.True(TemTexto(avanç, New Rectangle(40, 650, 400, 180)), "motor block")
         Finally
@@ -106,7 +136,9 @@ Public Class PrintTests
     Public Sub PrintsThePageWithItsTextsToThePdfPrinter()
         Try
             Dim f As frmBombas = Submersível()
-            Dim texto As String = Imprime(f.PrintDocument1, f.Label4.Text)
+            Assert.True(Imprimir(f, True, Nothing)) ' to a file, then Cancel: the program goes on
+            Assert.True(f.Visible)
+            Dim texto As String = Imprime(f, f.Label4.Text) ' and the tick does not stay
             Assert.Contains(BombaFamilia, texto)
             Assert.Contains(S34, texto)
             Assert.Contains(S39, texto)
@@ -114,7 +146,7 @@ Public Class PrintTests
             Assert.Contains(Junta(f.lblPeso.Text), texto)
 
             f = Avançada()
-            texto = Imprime(f.PrintDocument2, BombaFamilia & Te)
+            texto = Imprime(f, BombaFamilia & Te)
             Assert.Contains(Junta(S50 & BombaFamilia & Tm), texto)
             Assert.Contains(Junta(S54), texto)
             Assert.Contains(Junta(f.lblHGrup.Text), texto)
@@ -131,7 +163,7 @@ Public Class PrintTests
         f.Panel1.BackgroundImage = Cheia(f.Panel1.ClientSize, Color.Yellow)
         f.Pic1.Image = Cheia(f.Pic1.Size, Color.Red)
         f.Pic2.Image = Nothing
-        Dim b As Bitmap = Guarda("grafico.jpg", AddressOf CriaImagemSubm1)
+        Dim b As Bitmap = Guarda(f, "grafico.jpg")
         Dim origem As New Point((LargPágina - f.Panel1.Width) \ 2, 80)
         Dim Cor = Function(x As Integer, y As Integer) b.GetPixel(origem.X + x, origem.Y + y)
         Assert.True(Cor(f.Pic1.Left + 150, f.Pic1.Top + 300).R > 200 And Cor(f.Pic1.Left + 150, f.Pic1.Top + 300).G < 60, "Pic1")
@@ -139,7 +171,7 @@ Public Class PrintTests
         Assert.True(Cor(f.Pic2.Left + 126, 10).G > 200, "no Pic2 over the background")
 
         f.Pic2.Image = Cheia(f.Pic2.Size, Color.Blue)
-        b = Guarda("grafico.jpg", AddressOf CriaImagemSubm1)
+        b = Guarda(f, "grafico.jpg")
         Assert.True(Cor(f.Pic2.Left + 126, f.Pic2.Top + 86).B > 200 And Cor(f.Pic2.Left + 126, f.Pic2.Top + 86).R < 60, "Pic2")
     End Sub
 
