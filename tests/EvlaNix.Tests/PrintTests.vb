@@ -36,7 +36,7 @@ Public Class PrintTests
     ''' </summary>
     Private Function Imprimir(f As frmBombas, paraFicheiro As Boolean, ficheiro As String) As Boolean
         Dim guardar As Boolean = False
-        Dim Botão = Function(nome As String) CType(GetType(FileDialog).GetField(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f.SaveFileDialog1), Button)
+        Dim Gravar As Button = CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f.SaveFileDialog1), Button)
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each w As Form In Application.OpenForms
@@ -46,8 +46,8 @@ Public Class PrintTests
                                    ElseIf w.Visible And w.Modal Then ' SaveFileDialog1, or any other dialog: Cancel
                                        guardar = w.Text = f.SaveFileDialog1.Title
                                        If Not guardar Or ficheiro Is Nothing Then w.DialogResult = DialogResult.Cancel : Exit For
-                                       Botão("openSaveButton").Parent.Controls.OfType(Of ComboBox)().First(Function(c) c.Text.StartsWith(S48)).Text = ficheiro
-                                       Botão("openSaveButton").PerformClick()
+                                       Gravar.Parent.Controls.OfType(Of ComboBox)().First(Function(c) c.Text.StartsWith(S48)).Text = ficheiro
+                                       Gravar.PerformClick()
                                    Else
                                        Continue For
                                    End If
@@ -61,10 +61,11 @@ Public Class PrintTests
     End Function
 
     Private Function Guarda(f As frmBombas, nome As String) As Bitmap
+        Dim ficheiro As String = Path.Combine(Pasta, nome)
         Directory.CreateDirectory(Pasta)
-        File.Delete(Path.Combine(Pasta, nome))
-        Assert.True(Imprimir(f, True, Path.Combine(Pasta, nome)))
-        Using s As New MemoryStream(File.ReadAllBytes(Path.Combine(Pasta, nome)))
+        File.Delete(ficheiro)
+        Assert.True(Imprimir(f, True, ficheiro))
+        Using s As New MemoryStream(File.ReadAllBytes(ficheiro))
             Return New Bitmap(s)
         End Using
     End Function
@@ -79,7 +80,7 @@ Public Class PrintTests
         Return False
     End Function
 
-    ' Prints the document and returns the text of the PDF page that cups-pdf writes for it.
+    ' Prints the page without the tick and returns the text of the PDF page that cups-pdf writes for it.
     Private Function Imprime(f As frmBombas, título As String) As String
         Dim saída As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
         Directory.CreateDirectory(saída)
