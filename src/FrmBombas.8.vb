@@ -129,7 +129,7 @@ Partial Public Class frmBombas
             LabHmin = " 32,5 m"
             labHp = " 5,5 Hp "
             Labkw = " 4,0 Kw "
-            LabHBomb = " 1349 mm"
+            LabHBomb = " 1439 mm"
             LabHmot = " 583 mm"
             LabHgrup = " 2022 mm"
             LabPeso = " 13,9 kg"
@@ -258,7 +258,7 @@ Partial Public Class frmBombas
             LabHmin = " 24.7 m"
             labHp = " 4.0 Hp "
             Labkw = " 3.0 Kw "
-            LabHBomb = " 785 mm"
+            LabHBomb = " 813 mm"
             LabHmot = " 507 mm"
             LabHgrup = " 1320 mm"
             LabPeso = " 11 kg"
@@ -558,7 +558,7 @@ Partial Public Class frmBombas
             Labkw = " 1.1 Kw "
             LabHBomb = " 469 mm"
             LabHmot = " 299 mm"
-            LabHgrup = " 607 mm"
+            LabHgrup = " 765 mm"
             LabPeso = " 5,1 kg"
 
         End If
@@ -600,7 +600,7 @@ Partial Public Class frmBombas
             LabHmin = " 28.6 m"
             labHp = " 5 Hp "
             Labkw = " 3.7 Kw "
-            LabHBomb = " 1770 mm"
+            LabHBomb = " 1119 mm"
             LabHmot = " 546 mm"
             LabHgrup = " 1662 mm"
             LabPeso = " 13,0 kg"
@@ -614,7 +614,7 @@ Partial Public Class frmBombas
             LabHBomb = " 1184 mm"
             LabHmot = " 584 mm"
             LabHgrup = " 1765 mm"
-            LabPeso = " 13,8 kh"
+            LabPeso = " 13,8 kg"
 
         End If
         If BombaTipo = "BF20S18" Then
