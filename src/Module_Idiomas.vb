@@ -366,8 +366,8 @@ Module Module_Idiomas
         Msg06 = "Sólo los valores numéricos se pueden introducir"
         Msg07 = "      Tiene que seleccionar el material del tubo.       "
         Msg08 = "Tiene que seleccionar un motor.       "
-        Msg09 = "Tem que digitar uma extensão de cabo.       "
-        Msg10 = "      Debe introducir la extensión del cable.       "
+        Msg09 = "Debe introducir la extensión del cable.       "
+        Msg10 = "      Tiene que seleccionar una sección.       "
         Msg11 = "      Sección el demas permitido por el programa.       "
         Msg12 = "El programa no muestra las extensiones superiores a 2000m."
         Msg13 = "      Datos en falta para realizar el cálculo.          "
@@ -656,7 +656,7 @@ Module Module_Idiomas
         frmBombas.Label8.Text = "Pump Height (B)"
         frmBombas.Label9.Text = "Motor Height (M)"
         frmBombas.Label13.Text = "Pump weight"
-        frmBombas.Label39.Text = "Pipe Material"
+        frmBombas.Label39.Text = "Pump Material"
 
         '==========================================================================
 
