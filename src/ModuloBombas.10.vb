@@ -42,6 +42,7 @@ Partial Module ModuloBombas
         X = 5000 : Y = 14.35
         Calcular() : If EncBomb = True Then Exit Sub
         X = 5500 : Y = 10.18
+        Calcular() : If EncBomb = True Then Exit Sub
         BombaTipo = "BF5.5S7"
         ' Each model restarts at zero flow with its own head. For example, this model starts at
         ' 46.43, against 33.42 for BF5.5S5.
