@@ -15,7 +15,7 @@ Partial Module ModuloBombas
         BombaFamilia = "BF20S"
         BombaTipo = "BF20S2"
         'BF20S caudal alto
-        X1 = 0 : Y1 = 13.1
+        X = 0 : Y = 13.1
         Calcular()
         ' Exiting here leaves BombaTipo naming the model whose point matched. Nothing after the
         ' Calcular call in this sub assigns it again before returning.
