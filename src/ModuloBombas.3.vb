@@ -311,7 +311,7 @@ Partial Module ModuloBombas
             ElseIf BombaFamilia = "BF35S" Then
                 MyLista.Add("0")
                 MyLista.Add("0")
-                MyLista.Add("135")
+                MyLista.Add("186")
                 MyLista.Add("370")
                 MyLista.Add("550")
                 MyLista.Add("750")
