@@ -110,7 +110,7 @@ Partial Module ModuloBombas
                 Dt.Rows(Dt.Rows.Count - 1)("Hpont") = 296.02000000000004
                 Dt.Rows.Add()
                 Dt.Rows(Dt.Rows.Count - 1)("Qpont") = 300.0
-                Dt.Rows(Dt.Rows.Count - 1)("Hpont") = 355.634
+                Dt.Rows(Dt.Rows.Count - 1)("Hpont") = 355.6545
             ElseIf BombaFamilia = "BF14V" Then
 
                 Dt.Rows.Add()
@@ -413,7 +413,7 @@ Partial Module ModuloBombas
                 Dt.Rows(Dt.Rows.Count - 1)("Hpont") = 311.93415000000005
                 Dt.Rows.Add()
                 Dt.Rows(Dt.Rows.Count - 1)("Qpont") = 120.0
-                Dt.Rows(Dt.Rows.Count - 1)("Hpont") = 108.24000000000001
+                Dt.Rows(Dt.Rows.Count - 1)("Hpont") = 107.96940000000001
                 Dt.Rows.Add()
                 ' Spacing here is uneven: 30, 45, 45, 30, 30 from 120 to 300. Segment lengths
                 ' along the curve vary to match.
