@@ -275,9 +275,9 @@ Partial Module ModuloBombasExtra
             dt.Rows(dt.Rows.Count - 1).Item("Hpont") = 451 - (451 / Hmax) * 61.67 / 29 * NTurbMax
             dt.Rows.Add()
             dt.Rows(dt.Rows.Count - 1).Item("Qpont") = 120.0
-            ' Row five uses 152 where rows one and four use different literals, so the two points
-            ' do not fall in exactly the same place.
-            dt.Rows(dt.Rows.Count - 1).Item("Hpont") = 451 - (451 / Hmax) * 152 / 29 * NTurbMax
+            ' Row five uses 152.12, the same literal as row one, so the two points fall in exactly
+            ' the same place.
+            dt.Rows(dt.Rows.Count - 1).Item("Hpont") = 451 - (451 / Hmax) * 152.12 / 29 * NTurbMax
             dt.Rows.Add()
             dt.Rows(dt.Rows.Count - 1).Item("Qpont") = 150.0
             dt.Rows(dt.Rows.Count - 1).Item("Hpont") = 451 - (451 / Hmax) * 143.37 / 29 * NTurbMax
