@@ -40,9 +40,9 @@ Partial Module ModuloBombasExtra
     Private Sub CalcMotor()
 
         ' The computed horsepower is rounded up to the next standard rating, with matching kW and
-        ' AltMotor. Example: 8.2 HP becomes 10 HP and 7.5 kW. A value below 3 or above 200 matches
-        ' no branch and is left as computed.
-        If MotHP > 3 And MotHP < 3 Or MotHP = 3 Then
+        ' AltMotor. Example: 8.2 HP becomes 10 HP and 7.5 kW. A value below 3 becomes 3 HP; a value
+        ' above 200 matches no branch and is left as computed.
+        If MotHP < 3 Or MotHP = 3 Then
             MotHP = 3
             MotKw = 2.2
             AltMotor = 356
