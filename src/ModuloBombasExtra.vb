@@ -137,7 +137,7 @@ Partial Module ModuloBombasExtra
             (BombaFamilia = "BF35S" And frmBombas.txtLitHora.Text = 15000) Or _
             (BombaFamilia = "BF60S" And frmBombas.txtLitHora.Text = 25000) Or _
             (BombaFamilia = "BF80S" And frmBombas.txtLitHora.Text = 30000) Then
-            frmBombas.lblQmaxAlt.Text = AltEncontrada & " m"
+            frmBombas.lblQminAlt.Text = AltEncontrada & " m"
         End If
 
         If (BombaFamilia = "BF1.5S" And frmBombas.txtLitHora.Text = 1500) Or _
