@@ -246,7 +246,7 @@ Module ModuloPesquisa
 
             dt.Rows.Add()
             dt.Rows(dt.Rows.Count - 1).Item("Qpont") = 85.19
-            dt.Rows(dt.Rows.Count - 1).Item("Hpont") = 208.8086172344689
+            dt.Rows(dt.Rows.Count - 1).Item("Hpont") = 499
 
             dt.Rows.Add()
             dt.Rows(dt.Rows.Count - 1).Item("Qpont") = 168.0
