@@ -224,7 +224,16 @@ Module ModuloPreços
                 ' shorter than 3 characters makes Mid throw, and the catch leaves the display
                 ' unchanged.
                 Do
-                    J1 = InStr(J1, PreçosTxt, Mid(BombaPreço, 3, BombaPreço.Length - 2)) + BombaPreço.Length - 2
+                    J1 = InStr(J1, PreçosTxt, Mid(BombaPreço, 3, BombaPreço.Length - 2))
+                    ' No match with this material in the file: no prices, as with no row in the
+                    ' database.
+                    If J1 = 0 Then
+                        For Z = 1 To 8
+                            lblPreçoArray(Z).Visible = False : txtPreçoArray(Z).Visible = False
+                        Next
+                        Exit Sub
+                    End If
+                    J1 = J1 + BombaPreço.Length - 2
                     stg = Mid(PreçosTxt, J1, 8)
                     If InStr(stg, frmBombas.cmbMat.Text) > 0 Then Exit Do
                 Loop
@@ -232,7 +241,7 @@ Module ModuloPreços
                 Exit Sub
             End Try
 
-            J1 = InStr(J1 - 8, PreçosTxt, Mid(BombaPreço, 3, BombaPreço.Length - 2)) + BombaPreço.Length - 2
+            J1 = InStr(J1 - (BombaPreço.Length - 2), PreçosTxt, Mid(BombaPreço, 3, BombaPreço.Length - 2)) + BombaPreço.Length - 2
             ' Skip the material field. J1 now points at B4P, and the other 10 prices follow in
             ' 8-character steps.
             J1 = J1 + 8
@@ -580,7 +589,13 @@ Module ModuloPreços
             My.Computer.FileSystem.RenameFile(Application.StartupPath & "\Preços.bf", "Preços.gz")
         End If
         If File.Exists(Application.StartupPath & "\Preços.gz") = True Then
-            Descomprime(Application.StartupPath & "\Preços.gz")
+            Try
+                Descomprime(Application.StartupPath & "\Preços.gz")
+            Finally
+                If File.Exists(Application.StartupPath & "\Preços.gz") = True And File.Exists(Application.StartupPath & "\Preços.bf") = False Then
+                    My.Computer.FileSystem.RenameFile(Application.StartupPath & "\Preços.gz", "Preços.bf")
+                End If
+            End Try
         End If
     End Sub
 End Module

@@ -200,6 +200,21 @@ Public Class PriceTests
     End Sub
 
     <Fact>
+    Public Sub AMaterialMissingFromTheFileShowsNoPrices()
+        Dim f As frmBombas = Main
+        OpenPrices("BF4S", "BF4S25")
+        Dim lido As String = PreçosTxt
+        PreçosTxt = PreçosTxt.Replace("4S2500000316", "4S2500000999")
+        Try
+            f.cmbMat.SelectedIndex = 1
+            Assert.Empty(Preços())
+        Finally
+            PreçosTxt = lido
+            f.cmbMat.SelectedIndex = 0
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ReadingTheFileLeavesPreçosBfInPlaceAndNoTextBehind()
         Assert.True(AcessaPreçosTxt)
         Assert.StartsWith("0001.5S600000304", PreçosTxt)
