@@ -68,7 +68,7 @@ Partial Public Class frmBombas
             LabHmin = " 25.1 m"
             labHp = " 1.5 Hp "
             Labkw = " 1.1 Kw "
-            LabHBomb = " 769 mm"
+            LabHBomb = " 470 mm"
             LabHmot = " 299 mm"
             LabHgrup = " 769 mm"
             LabPeso = " 6,2 kg"
@@ -304,7 +304,7 @@ Partial Public Class frmBombas
             LabHBomb = " 1478 mm"
             LabHmot = " 842 mm"
             LabHgrup = " 2320 mm"
-            LabPeso = " 38,8 kg"
+            LabPeso = " 30,8 kg"
         End If
 
         If BombaTipo = "BF60S12" Then
@@ -422,7 +422,7 @@ Partial Public Class frmBombas
             LabHmin = " 81.8 m"
             labHp = " 60 Hp "
             Labkw = " 45 Kw "
-            LabHBomb = " 3228 mm"
+            LabHBomb = " 3238 mm"
             LabHmot = " 1558 mm"
             LabHgrup = " 4796 mm"
             LabPeso = " 68,1 kg"
@@ -521,7 +521,7 @@ Partial Public Class frmBombas
             Labkw = " 11 Kw "
             LabHBomb = " 901 mm"
             LabHmot = " 712 mm"
-            LabHgrup = " 1803 mm"
+            LabHgrup = " 1613 mm"
             LabPeso = " 18.0 kg"
         End If
 
