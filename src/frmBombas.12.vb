@@ -34,7 +34,7 @@ Partial Public Class frmBombas
             LabHmax = " 31.4 m" : LabHmin = "10.7 m"
             labHp = " 12.5 Hp " : Labkw = " 9.3 Kw "
             LabHBomb = " 584 mm" : LabHmot = " 679 mm"
-            LabHgrup = " 1253 mm" : LabPeso = " 16.7 kg"
+            LabHgrup = " 1263 mm" : LabPeso = " 16.7 kg"
             LabDiam = "172mm / 174mm"
         ElseIf BombaTipo = "BF120S3*" Then
             LabHmax = " 47.7 m" : LabHmin = "19.1 m"
@@ -172,7 +172,7 @@ Partial Public Class frmBombas
             LabHmax = " 332.2 m" : LabHmin = "174.5 m"
             labHp = " 125 Hp " : Labkw = " 93 Kw "
             LabHBomb = " 3049 mm" : LabHmot = " 1740 mm"
-            LabHgrup = " 4798 mm" : LabPeso = " 84 kg"
+            LabHgrup = " 4789 mm" : LabPeso = " 84 kg"
             LabDiam = "199mm / 202mm"
         End If
 
