@@ -239,9 +239,9 @@ Partial Public Class frmBombas
     ''' </summary>
     Private Sub btnPesquisa_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnPesquisa.MouseDown
 
+        b = 0
         If lblTapaIdiomas.Visible = False Then Exit Sub
         If txtAltura.Text = "" Or txtmh.Text = "" Then Exit Sub 'altura ou caudal
-        b = 0
         Timer2.Interval = 500
         Timer2.Start()
     End Sub
@@ -387,7 +387,7 @@ Partial Public Class frmBombas
             End If
         End If
         ' When Label4 ends in "S", all 8 price labels and boxes are hidden.
-        If Mid(Label4.Text, Label4.Text.Length, 1) = "S" Then
+        If Label4.Text.Length > 0 AndAlso Mid(Label4.Text, Label4.Text.Length, 1) = "S" Then
             For Z = 1 To 8
                 lblPreçoArray(Z).Visible = False : txtPreçoArray(Z).Visible = False
             Next

@@ -215,6 +215,18 @@ Public Class PriceTests
     End Sub
 
     <Fact>
+    Public Sub ThePriceButtonStillOpensThePanelAfterALanguageChange()
+        Dim f As frmBombas = Main
+        OpenPrices("BF4S", "BF4S25")
+        f.btnPreço.PerformClick()
+        Run(f, "picPt_Click", f.picPT, EventArgs.Empty)
+        Assert.Equal("", f.Label4.Text)
+        Assert.True(f.btnPreço.Visible)
+        f.btnPreço.PerformClick()
+        Assert.True(f.PanelPreços.Visible)
+    End Sub
+
+    <Fact>
     Public Sub ReadingTheFileLeavesPreçosBfInPlaceAndNoTextBehind()
         Assert.True(AcessaPreçosTxt)
         Assert.StartsWith("0001.5S600000304", PreçosTxt)
