@@ -45,6 +45,9 @@ Partial Public Class frmBombas
             myReader = myCmd.ExecuteReader
 
             ' If several names match, the ID of the last row read is kept.
+            I = 0
+            DescB = 0 : DescG = 0
+            lblDescBomba.Text = "0%" : lblDescGrupo.Text = "0%"
             While myReader.Read
                 I = myReader("ID")
             End While
@@ -81,10 +84,15 @@ Partial Public Class frmBombas
             ' pump discount, then the group discount. A name found at position 10 with length 3
             ' gives I = 13, so Mid reads characters 13-17 and 18-22.
             I = InStr(PreçosTxt, ComboBox1.Text)
-            I += ComboBox1.Text.Length
+            If I > 0 Then
+                I += ComboBox1.Text.Length
 
-            DescB = Val(Mid(PreçosTxt, I, 5))
-            DescG = Val(Mid(PreçosTxt, I + 5, 5))
+                DescB = Val(Mid(PreçosTxt, I, 5))
+                DescG = Val(Mid(PreçosTxt, I + 5, 5))
+            Else
+                DescB = 0
+                DescG = 0
+            End If
 
             lblDescBomba.Text = DescB & "%"
             lblDescGrupo.Text = DescG & "%"
@@ -441,7 +449,7 @@ Partial Public Class frmBombas
 
     Private Sub DefineIdioma()
         LoadMe()
-        Me.Text = S28
+        If Vert = True Then Me.Text = Module_Idiomas.S29 Else Me.Text = S28
 
     End Sub
 
