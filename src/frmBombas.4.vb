@@ -131,8 +131,8 @@ Partial Public Class frmBombas
 			
 			Call BF10SCaudAlt()
 			Do Until (AltEncontrada > Alt * 0.97 Or AltEncontrada > Alt * 0.97)
-				Call BF10SCaudAlt()
 				Alt = Alt + 0.2
+				Call BF10SCaudAlt()
 				If Alt > 276 Then
 					AltNexiste = True
 					Exit Do
@@ -148,8 +148,8 @@ Partial Public Class frmBombas
 			
 			Call BF13SCaudAlt()
 			Do Until (AltEncontrada > Alt * 0.97 Or AltEncontrada > Alt * 0.97)
-				Call BF13SCaudAlt()
 				Alt = Alt + 0.2
+				Call BF13SCaudAlt()
 				If Alt > 253 Then
 					AltNexiste = True
 					Exit Do
@@ -165,8 +165,8 @@ Partial Public Class frmBombas
 			
 			Call BF20SCaudAlt()
 			Do Until (AltEncontrada > Alt * 0.97 Or AltEncontrada > Alt * 0.97)
-				Call BF20SCaudAlt()
 				Alt = Alt + 0.2
+				Call BF20SCaudAlt()
 				If Alt > 180 Then
 					AltNexiste = True
 					If EncBomb = True Then Exit Do
