@@ -460,9 +460,9 @@ Partial Public Class frmBombas
 
             RendBF14V()
 
-            ' For the third option this factor is 0.7, so 50 becomes 35. That differs from the 0.8
+            ' For the third option this factor is 0.8, so 50 becomes 40. That matches the 0.8
             ' used for the first two options.
-            Ef *= 0.7
+            Ef *= 0.8
 
         End If
 
