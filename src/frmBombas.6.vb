@@ -46,47 +46,46 @@ Partial Public Class frmBombas
         End If
 
         If ForaCurva1 = False And ForaCurva2 = False And ForaCurva3 = False And Ef3 <> 0 Then
-            ' Comparisons are strict, so tied efficiencies fill none of the tied places. With Ef1
-            ' = Ef2 = 70 and Ef3 = 60, only the third place is set (to option 3), and the first
-            ' two stay empty.
-            If Ef1 > Ef2 And Ef1 > Ef3 Then
+            ' Tied efficiencies are placed in option order. With Ef1 = Ef2 = 70 and Ef3 = 60,
+            ' option 1 is first, option 2 second and option 3 third.
+            If Ef1 >= Ef2 And Ef1 >= Ef3 Then
                 MelhorBombaOpçãoReal1 = MelhorBombaOpção1
             End If
-            If Ef2 > Ef1 And Ef2 > Ef3 Then
+            If Ef2 > Ef1 And Ef2 >= Ef3 Then
                 MelhorBombaOpçãoReal1 = MelhorBombaOpção2
             End If
 
             If Ef3 > Ef1 And Ef3 > Ef2 Then
                 MelhorBombaOpçãoReal1 = MelhorBombaOpção3
             End If
-            If Ef1 > Ef2 And Ef1 < Ef3 Then
+            If Ef1 >= Ef2 And Ef1 < Ef3 Then
                 MelhorBombaOpçãoReal2 = MelhorBombaOpção1
             End If
-            If Ef1 > Ef3 And Ef1 < Ef2 Then
+            If Ef1 >= Ef3 And Ef1 < Ef2 Then
                 MelhorBombaOpçãoReal2 = MelhorBombaOpção1
             End If
 
             If Ef2 > Ef1 And Ef2 < Ef3 Then
                 MelhorBombaOpçãoReal2 = MelhorBombaOpção2
             End If
-            If Ef2 > Ef3 And Ef2 < Ef1 Then
+            If Ef2 >= Ef3 And Ef2 <= Ef1 Then
                 MelhorBombaOpçãoReal2 = MelhorBombaOpção2
             End If
 
-            If Ef3 > Ef1 And Ef3 < Ef2 Then
+            If Ef3 > Ef1 And Ef3 <= Ef2 Then
                 MelhorBombaOpçãoReal2 = MelhorBombaOpção3
             End If
-            If Ef3 > Ef2 And Ef3 < Ef1 Then
+            If Ef3 > Ef2 And Ef3 <= Ef1 Then
                 MelhorBombaOpçãoReal2 = MelhorBombaOpção3
             End If
 
             If Ef1 < Ef2 And Ef1 < Ef3 Then
                 MelhorBombaOpçãoReal3 = MelhorBombaOpção1
             End If
-            If Ef2 < Ef1 And Ef2 < Ef3 Then
+            If Ef2 <= Ef1 And Ef2 < Ef3 Then
                 MelhorBombaOpçãoReal3 = MelhorBombaOpção2
             End If
-            If Ef3 < Ef1 And Ef3 < Ef2 Then
+            If Ef3 <= Ef1 And Ef3 <= Ef2 Then
                 MelhorBombaOpçãoReal3 = MelhorBombaOpção3
             End If
 
@@ -100,10 +99,10 @@ Partial Public Class frmBombas
         And ForaCurva3 = True _
         And Ef3 <> 0 Then
 
-            If Ef2 > Ef3 Then
+            If Ef2 >= Ef3 Then
                 MelhorBombaOpçãoReal2 = MelhorBombaOpção2
             End If
-            If Ef2 > Ef3 Then
+            If Ef2 >= Ef3 Then
                 MelhorBombaOpçãoReal3 = MelhorBombaOpção3
             End If
 
@@ -124,10 +123,10 @@ Partial Public Class frmBombas
             And ForaCurva3 = False _
             And Ef3 <> 0 Then
 
-            If Ef1 > Ef3 Then
+            If Ef1 >= Ef3 Then
                 MelhorBombaOpçãoReal1 = MelhorBombaOpção1
             End If
-            If Ef1 > Ef3 Then
+            If Ef1 >= Ef3 Then
                 MelhorBombaOpçãoReal3 = MelhorBombaOpção3
             End If
 
@@ -147,10 +146,10 @@ Partial Public Class frmBombas
             And ForaCurva3 = True _
             And Ef3 <> 0 Then
 
-            If Ef1 > Ef2 Then
+            If Ef1 >= Ef2 Then
                 MelhorBombaOpçãoReal1 = MelhorBombaOpção1
             End If
-            If Ef1 > Ef2 Then
+            If Ef1 >= Ef2 Then
                 MelhorBombaOpçãoReal2 = MelhorBombaOpção2
             End If
 
@@ -173,10 +172,10 @@ Partial Public Class frmBombas
                 MelhorBombaOpçãoReal3 = MelhorBombaOpção1
             End If
 
-            If Ef2 > Ef3 Then
+            If Ef2 >= Ef3 Then
                 MelhorBombaOpçãoReal1 = MelhorBombaOpção2
             End If
-            If Ef2 > Ef3 Then
+            If Ef2 >= Ef3 Then
                 MelhorBombaOpçãoReal2 = MelhorBombaOpção3
             End If
 
@@ -189,17 +188,17 @@ Partial Public Class frmBombas
 
         End If
 
-        ' Option 3, the only one in curve, takes first place. The block at the next out-of-curve
-        ' pair check then replaces the first two places.
+        ' Option 3, the only one in curve, takes first place. Options 1 and 2 follow in order of
+        ' efficiency.
         If ForaCurva1 = True _
          And ForaCurva2 = True _
          And ForaCurva3 = False _
          And Ef3 <> 0 Then
 
-            If Ef1 > Ef2 Then
+            If Ef1 >= Ef2 Then
                 MelhorBombaOpçãoReal2 = MelhorBombaOpção1
             End If
-            If Ef1 > Ef2 Then
+            If Ef1 >= Ef2 Then
                 MelhorBombaOpçãoReal3 = MelhorBombaOpção2
             End If
 
@@ -220,61 +219,61 @@ Partial Public Class frmBombas
             And ForaCurva3 = True _
             And Ef3 <> 0 Then
 
-            If Ef1 > Ef2 And Ef1 > Ef3 Then
+            If Ef1 >= Ef2 And Ef1 >= Ef3 Then
                 MelhorBombaOpçãoReal1 = MelhorBombaOpção1
             End If
-            If Ef2 > Ef1 And Ef2 > Ef3 Then
+            If Ef2 > Ef1 And Ef2 >= Ef3 Then
                 MelhorBombaOpçãoReal1 = MelhorBombaOpção2
             End If
 
             If Ef3 > Ef1 And Ef3 > Ef2 Then
                 MelhorBombaOpçãoReal1 = MelhorBombaOpção3
             End If
-            If Ef1 > Ef2 And Ef1 < Ef3 Then
+            If Ef1 >= Ef2 And Ef1 < Ef3 Then
                 MelhorBombaOpçãoReal2 = MelhorBombaOpção1
             End If
-            If Ef1 > Ef3 And Ef1 < Ef2 Then
+            If Ef1 >= Ef3 And Ef1 < Ef2 Then
                 MelhorBombaOpçãoReal2 = MelhorBombaOpção1
             End If
 
             If Ef2 > Ef1 And Ef2 < Ef3 Then
                 MelhorBombaOpçãoReal2 = MelhorBombaOpção2
             End If
-            If Ef2 > Ef3 And Ef2 < Ef1 Then
+            If Ef2 >= Ef3 And Ef2 <= Ef1 Then
                 MelhorBombaOpçãoReal2 = MelhorBombaOpção2
             End If
 
-            If Ef3 > Ef1 And Ef3 < Ef2 Then
+            If Ef3 > Ef1 And Ef3 <= Ef2 Then
                 MelhorBombaOpçãoReal2 = MelhorBombaOpção3
             End If
-            If Ef3 > Ef2 And Ef3 < Ef1 Then
+            If Ef3 > Ef2 And Ef3 <= Ef1 Then
                 MelhorBombaOpçãoReal2 = MelhorBombaOpção3
             End If
 
             If Ef1 < Ef2 And Ef1 < Ef3 Then
                 MelhorBombaOpçãoReal3 = MelhorBombaOpção1
             End If
-            If Ef2 < Ef1 And Ef2 < Ef3 Then
+            If Ef2 <= Ef1 And Ef2 < Ef3 Then
                 MelhorBombaOpçãoReal3 = MelhorBombaOpção2
             End If
-            If Ef3 < Ef1 And Ef3 < Ef2 Then
+            If Ef3 <= Ef1 And Ef3 <= Ef2 Then
                 MelhorBombaOpçãoReal3 = MelhorBombaOpção3
             End If
 
         End If
 
-        ' This block runs after the three-candidate blocks. When options 1 and 2 are both out of
-        ' curve, it rewrites the first two places from those two alone, whatever option 3 is. The
-        ' third place keeps what an earlier block set.
+        ' With no third option and options 1 and 2 both out of curve, the first two places are
+        ' ordered by efficiency.
         If ForaCurva1 = True _
             And Ef1 <> 0 _
             And ForaCurva2 = True _
-            And Ef2 <> 0 Then
+            And Ef2 <> 0 _
+            And Ef3 = 0 Then
 
-            If Ef1 > Ef2 Then
+            If Ef1 >= Ef2 Then
                 MelhorBombaOpçãoReal1 = MelhorBombaOpção1
             End If
-            If Ef1 > Ef2 Then
+            If Ef1 >= Ef2 Then
                 MelhorBombaOpçãoReal2 = MelhorBombaOpção2
             End If
 
@@ -299,16 +298,26 @@ Partial Public Class frmBombas
 
         End If
 
-        ' Two in-curve options and no third are ordered by efficiency. Equal efficiencies leave
-        ' both places empty.
+        ' With no third option and only option 1 out of curve, option 2 goes first.
+        If ForaCurva1 = True _
+             And ForaCurva2 = False _
+             And Ef2 <> 0 _
+             And Ef3 = 0 Then
+
+            MelhorBombaOpçãoReal1 = MelhorBombaOpção2
+            MelhorBombaOpçãoReal2 = MelhorBombaOpção1
+
+        End If
+
+        ' Two in-curve options and no third are ordered by efficiency.
         If ForaCurva1 = False _
             And ForaCurva2 = False _
             And Ef3 = 0 Then
 
-            If Ef1 > Ef2 Then
+            If Ef1 >= Ef2 Then
                 MelhorBombaOpçãoReal1 = MelhorBombaOpção1
             End If
-            If Ef1 > Ef2 Then
+            If Ef1 >= Ef2 Then
                 MelhorBombaOpçãoReal2 = MelhorBombaOpção2
             End If
             If Ef2 > Ef1 Then

@@ -220,14 +220,18 @@ Public Class SearchTests
 
     ''' <summary>
     ''' At 3000 l/h BF4S, BF5.5S and BF10S are all on their curves and go by efficiency; at 1200 l/h only BF4S
-    ''' is (BF5.5S starts at 1500, BF10S at 2000), so it comes first whatever the efficiencies.
+    ''' is (BF5.5S starts at 1500, BF10S at 2000), so it comes first whatever the efficiencies. Two models of
+    ''' one family have the same efficiency, and keep their order.
     ''' </summary>
     <Theory>
     <InlineData(3000, "BF10S6", "BF5.5S8", "BF4S10", "BF5.5S8", "BF4S10", "BF10S6")>
     <InlineData(1200, "BF4S10", "BF10S6", "BF5.5S8", "BF4S10", "BF5.5S8", "BF10S6")>
+    <InlineData(1200, "BF10S6", "BF5.5S8", "BF4S10", "BF4S10", "BF5.5S8", "BF10S6")>
+    <InlineData(1200, "BF5.5S8", "BF4S10", "", "BF4S10", "BF5.5S8", "")>
+    <InlineData(3000, "BF4S12", "BF4S10", "BF10S6", "BF4S12", "BF4S10", "BF10S6")>
     Public Sub OptionsAreOrderedInCurveFirstThenByEfficiency(flow As Integer, found1 As String, found2 As String, found3 As String, first As String, second As String, third As String)
         Dim f As frmBombas = Start()
-        Dim heads As New Dictionary(Of String, Decimal) From {{"BF4S10", 41}, {"BF5.5S8", 42}, {"BF10S6", 43}}
+        Dim heads As New Dictionary(Of String, Decimal) From {{"BF4S10", 41}, {"BF5.5S8", 42}, {"BF10S6", 43}, {"BF4S12", 44}, {"", 0}}
         Caud = flow
         MelhorBombaOpção1 = found1 : MelhorBombaOpção2 = found2 : MelhorBombaOpção3 = found3
         MelhorAlturaOpção1 = heads(found1) : MelhorAlturaOpção2 = heads(found2) : MelhorAlturaOpção3 = heads(found3)
