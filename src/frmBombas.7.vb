@@ -562,7 +562,6 @@ Partial Public Class frmBombas
         Next
 
         btnPreço.Visible = False
-        PanelPreços.Visible = False
         Label37.Visible = False
 
         If PanelPreços.Visible Then
@@ -572,6 +571,7 @@ Partial Public Class frmBombas
                 txtPreçoArray(Z).Text = ""
             Next
         End If
+        PanelPreços.Visible = False
     End Sub
 
     Private Sub lbl21_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl21.Click
