@@ -21,7 +21,7 @@ Partial Public Class frmBombas
             Labkw = " 1.1 Kw "
             LabHBomb = " 335 mm"
             LabHmot = " 299 mm"
-            LabHgrup = " 324 mm"
+            LabHgrup = " 634 mm"
             LabPeso = " 5,8 kg"
         End If
         If BombaTipo = "BF21S3" Then
@@ -31,7 +31,7 @@ Partial Public Class frmBombas
             Labkw = " 1.5 Kw "
             LabHBomb = " 380 mm"
             LabHmot = " 327 mm"
-            LabHgrup = " 607 mm"
+            LabHgrup = " 707 mm"
             LabPeso = " 6,9 kg"
         End If
         If BombaTipo = "BF21S5" Then
@@ -51,7 +51,7 @@ Partial Public Class frmBombas
             Labkw = " 3.7 Kw "
             LabHBomb = " 515 mm"
             LabHmot = " 545 mm"
-            LabHgrup = " 1240 mm"
+            LabHgrup = " 1060 mm"
             LabPeso = " 10,2 kg"
         End If
         If BombaTipo = "BF21S8" Then
