@@ -91,6 +91,11 @@ Public Class frmPreços
                         Me.Hide()
                         Exit Sub
                     End If
+                Else
+                    MsgBox("Password incorrecta.                 ", 16)
+                    txtPass.Text = ""
+                    txtPass.Focus()
+                    Exit Sub
                 End If
             End If
             If stg <> txtPass.Text Then
@@ -526,7 +531,7 @@ Public Class frmPreços
         If MsgBox("Confirma que quer guardar?                   ", 1) = vbCancel Then
             Exit Sub
         End If
-        If dgvPreç.Visible Then
+        If dgvPreç.Visible AndAlso dgvPreç.CurrentCell IsNot Nothing Then
             ColP = dgvPreç.CurrentCell.ColumnIndex
             RowP = dgvPreç.CurrentCell.RowIndex
             dgvPreç.EndEdit()
@@ -597,6 +602,38 @@ Public Class frmPreços
             If dsPreço.HasChanges Then
                 Dim Tabsws As New OleDbCommandBuilder(daPreço)
                 daPreço.Update(dsPreço, "TabPreçosBombas")
+            End If
+        ElseIf dgvDescont.Visible Then
+            dgvDescont.EndEdit()
+            strSql = "SELECT * FROM TabPreçosDescontos"
+            Dim daDcont As New OleDbDataAdapter(strSql, StrConexão)
+            Dim dsDcont As New DataSet
+            daDcont.Fill(dsDcont, "TabPreçosDescontos")
+            Dim dtDcont As DataTable = dsDcont.Tables("TabPreçosDescontos")
+            Dim DRow As DataRow
+            For I = 0 To dgvDescont.Rows.Count - 1
+                stg = dgvDescont.Rows(I).Cells(1).Value
+                If stg <> "" Then ConverteDecimal() Else D = 0
+                Dim DBomba As Decimal = D
+                stg = dgvDescont.Rows(I).Cells(2).Value
+                If stg <> "" Then ConverteDecimal() Else D = 0
+                Dim DGrupo As Decimal = D
+                dtDcont.DefaultView.RowFilter = "NumClient = " & dgvDescont.Rows(I).Cells(3).Value
+                If dtDcont.DefaultView.Count > 0 Then
+                    DRow = dtDcont.DefaultView.Item(0).Row
+                    DRow("Bomba") = DBomba
+                    DRow("Grupo") = DGrupo
+                ElseIf DBomba <> 0 Or DGrupo <> 0 Then
+                    DRow = dtDcont.NewRow()
+                    DRow("NumClient") = dgvDescont.Rows(I).Cells(3).Value
+                    DRow("Bomba") = DBomba
+                    DRow("Grupo") = DGrupo
+                    dtDcont.Rows.Add(DRow)
+                End If
+            Next
+            If dsDcont.HasChanges Then
+                Dim Tabsws As New OleDbCommandBuilder(daDcont)
+                daDcont.Update(dsDcont, "TabPreçosDescontos")
             End If
         End If
     End Sub

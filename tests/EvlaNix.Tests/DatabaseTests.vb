@@ -93,6 +93,9 @@ Public Class DatabaseTests
         Adm.btnNova.PerformClick()
         Assert.Null(Aceita("bombas"))
         Assert.Null(Aceita("nova1"))
+        ' A repeat that differs, the old password included, is refused and asked for again.
+        Assert.StartsWith("Password incorrecta.", Aceita("bombas"))
+        Assert.False(Adm.ToolStrip1.Visible)
         Assert.StartsWith("Password modificada com sucesso.", Aceita("nova1"))
         Assert.False(Adm.Visible)
         RightClickPreço()
@@ -126,6 +129,22 @@ Public Class DatabaseTests
         Adm.tsbtnDescont.PerformClick()
         Dim linhas = Adm.dgvDescont.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(0).Value & " " & r.Cells(1).Value & " " & r.Cells(2).Value).ToArray()
         Assert.Equal({"Agro Ribatejo 5 0", "Bombagem Lusa 8 6", "Furos do Sul SA 15 12", "Hidrocampo Lda 10 7,5", "Rega Minho Lda 12,5 10"}, linhas)
+    End Sub
+
+    <Fact>
+    Public Sub AnEditedDiscountIsSavedAndGivesTheCustomersDiscount()
+        OpenAdministration()
+        Adm.tsbtnDescont.PerformClick()
+        Dim g As DataGridView = Adm.dgvDescont
+        Assert.Equal("Agro Ribatejo", g.Rows(0).Cells(0).Value)
+        g.CurrentCell = g.Rows(0).Cells(1)
+        g.BeginEdit(True)
+        g.EditingControl.Text = "7,5"
+        Assert.StartsWith("Confirma que quer guardar?", Answer(Sub() Adm.tsbtnGuard.PerformClick()))
+        Adm.tsbtnVoltar.PerformClick()
+        Main.ComboBox1.Text = "Agro Ribatejo"
+        Assert.Equal("7,5%", Main.lblDescBomba.Text)
+        Main.ComboBox1.Text = Main.ComboBox1.Items(0)
     End Sub
 
     <Fact>
