@@ -1308,10 +1308,9 @@ Public Class frmUtil
 
     Private Sub btnCalcTub_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalcTub.Click
 
-        ' And binds tighter than Or, so the diameter counts as missing only when both txtDiam and
-        ' cmbDiam are empty. Only txtQmh is tested because typing in any flow box fills the other
-        ' two.
-        If txtQmh.Text = "" Or txtComp.Text = "" Or txtDiam.Text = "" And cmbDiam.Text = "" Or cmbMatTub.Text = "" Then
+        ' The diameter counts as missing when the visible one of txtDiam and cmbDiam is empty. Only
+        ' txtQmh is tested because typing in any flow box fills the other two.
+        If txtQmh.Text = "" Or txtComp.Text = "" Or (txtDiam.Visible And txtDiam.Text = "") Or (cmbDiam.Visible And cmbDiam.Text = "") Or cmbMatTub.Text = "" Then
             If MsgBox(Msg13, MsgBoxStyle.Critical, "Selvedor") = MsgBoxResult.Ok Then
                 Exit Sub
             End If
@@ -1372,7 +1371,7 @@ Public Class frmUtil
             ' Fact1 holds the flow and diameter terms, Fact2 the logarithmic friction term raised
             ' to −2. Their product is the head loss per metre.
             Fact1 = (0.2026 * Math.Pow(Q, 2)) / (Math.Pow(d, 5) * g)
-            Fact2 = ((0.27 * (k / d)) + (0.000017748 / Math.Sqrt(Math.Pow(d, 3) * g * j)))
+            Fact2 = ((0.27 * (k / d)) + If(PerdCarg = 0, 0, 0.000017748 / Math.Sqrt(Math.Pow(d, 3) * g * PerdCarg)))
             Fact2 = Math.Pow(Math.Log10(Fact2), -2)
 
             ' Rounding both sides to four places sets the convergence step at 0.0001 m per metre.

@@ -83,8 +83,9 @@ Public Class UtilTests
 
     <Fact>
     Public Sub PipeLossIsTheSameInPortugueseAndEnglish()
-        ' By hand (Colebrook as the code writes it), galvanised 53 mm at 10 m³/h: V = 1,26 m/s, 4,13 m per 100 m.
-        Dim expected As String() = {"4,13", "16,27", "8,59", "34,25"}
+        ' By hand (Colebrook, with the head loss per metre in its viscosity term), galvanised 53 mm at 10 m³/h:
+        ' V = 1,26 m/s, 5,79 m per 100 m.
+        Dim expected As String() = {"5,79", "20,29", "9,18", "35,43"}
         Try
             For Each flag As PictureBox In {Main.picPT, Main.picUK}
                 Click(flag)
@@ -169,7 +170,7 @@ Public Class UtilTests
         Assert.False(u.cmbDiam.Visible)
         u.txtDiam.Text = "53.0"
         u.btnCalcTub.PerformClick()
-        Assert.Equal(" 4,13 mca", u.lblResult.Text)
+        Assert.Equal(" 5,79 mca", u.lblResult.Text)
         Click(u.chkSelect)
     End Sub
 
@@ -180,6 +181,13 @@ Public Class UtilTests
         u.cmbMatTub.SelectedIndex = -1
         Assert.Equal(Msg07, Answer(Sub() Run(u, "cmbDiam_Click", u.cmbDiam, EventArgs.Empty)))
         Assert.Equal(Msg13, Answer(Sub() Pipe(1, "10", "")))
+        ' A diameter typed, then the list chosen and no diameter picked in it.
+        Pipe(1, "10")
+        Click(u.chkDigit)
+        u.txtDiam.Text = "53.0"
+        Click(u.chkSelect)
+        u.cmbDiam.SelectedIndex = -1
+        Assert.Equal(Msg13, Answer(Sub() u.btnCalcTub.PerformClick()))
         Assert.Equal(Msg14, Answer(Sub() Pipe(0, "5", "100", 0)))
         Assert.Equal({"", ""}, {u.lblResult.Text, u.lblVelc.Text})
     End Sub
