@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' J14: lblPrint's page saved as a picture (CriaImagemSubm1 / CriaImagemVert1 / CriaImagem2 at
+''' lblPrint's page saved as a picture (CriaImagemSubm1 / CriaImagemVert1 / CriaImagem2 at
 ''' CaminhoFile) and printed (PrintDocument1 / PrintDocument2) on the virtual PDF printer, whose pages
 ''' land in $HOME/PDF. Each goes through lblPrint_Click, its two dialogs answered as a user would.
 ''' </summary>

@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' The search (J2, J3, J4), Back (J8), the languages (J10) and Exit (J15), driven through the form's own
+''' The search, Back, the languages and Exit, driven through the form's own
 ''' controls and handlers, and the rules the search rests on: Calcular's fit, the ordering into Opção 1-3
 ''' and the family range checks.
 ''' </summary>

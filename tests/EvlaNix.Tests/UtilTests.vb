@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' The utilities form (J13), reached from the main window's Label29: cable section and pipe friction loss.
+''' The utilities form, reached from the main window's Label29: cable section and pipe friction loss.
 ''' </summary>
 Public Class UtilTests
     Implements IDisposable
