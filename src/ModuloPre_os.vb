@@ -511,7 +511,8 @@ Module ModuloPreços
 
     ''' <summary>
     ''' Decompresses into PreçosTxt through a temporary Preços.txt that is deleted right after
-    ''' reading, then renames Preços.gz back to Preços.bf. Errors propagate to the caller.
+    ''' reading. Preços.gz is renamed back to Preços.bf even when decompression fails, so the next
+    ''' start finds it. Errors propagate to the caller.
     ''' </summary>
     Public Sub Descomprime(ByVal arquivo As String)
         Dim msComp As MemoryStream
@@ -552,13 +553,13 @@ Module ModuloPreços
             If Not stream Is Nothing Then
                 stream.Close()
             End If
+            If File.Exists(Application.StartupPath & "\Preços.gz") = True Then
+                My.Computer.FileSystem.RenameFile(Application.StartupPath & "\Preços.gz", "Preços.bf")
+            End If
         End Try
         If File.Exists(Application.StartupPath & "\Preços.txt") = True Then
             PreçosTxt = File.ReadAllText(Application.StartupPath & "\Preços.txt")
             File.Delete(Application.StartupPath & "\Preços.txt")
-        End If
-        If File.Exists(Application.StartupPath & "\Preços.gz") = True Then
-            My.Computer.FileSystem.RenameFile(Application.StartupPath & "\Preços.gz", "Preços.bf")
         End If
     End Sub
     ''' <summary>
@@ -589,13 +590,7 @@ Module ModuloPreços
             My.Computer.FileSystem.RenameFile(Application.StartupPath & "\Preços.bf", "Preços.gz")
         End If
         If File.Exists(Application.StartupPath & "\Preços.gz") = True Then
-            Try
-                Descomprime(Application.StartupPath & "\Preços.gz")
-            Finally
-                If File.Exists(Application.StartupPath & "\Preços.gz") = True And File.Exists(Application.StartupPath & "\Preços.bf") = False Then
-                    My.Computer.FileSystem.RenameFile(Application.StartupPath & "\Preços.gz", "Preços.bf")
-                End If
-            End Try
+            Descomprime(Application.StartupPath & "\Preços.gz")
         End If
     End Sub
 End Module
