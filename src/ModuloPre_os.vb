@@ -241,7 +241,6 @@ Module ModuloPreços
                 Exit Sub
             End Try
 
-            J1 = InStr(J1 - (BombaPreço.Length - 2), PreçosTxt, Mid(BombaPreço, 3, BombaPreço.Length - 2)) + BombaPreço.Length - 2
             ' Skip the material field. J1 now points at B4P, and the other 10 prices follow in
             ' 8-character steps.
             J1 = J1 + 8
