@@ -1013,7 +1013,7 @@ Partial Module ModuloBombas
         If EncBomb = True Then Exit Sub
 
         X = 90000
-        Y = 75.5
+        Y = 70.54
         Calcular()
         If EncBomb = True Then Exit Sub
 
@@ -1053,7 +1053,7 @@ Partial Module ModuloBombas
         If EncBomb = True Then Exit Sub
 
         X = 110000
-        Y = 62.31
+        Y = 52.44
         Calcular()
         If EncBomb = True Then Exit Sub
 
@@ -1212,7 +1212,7 @@ Partial Module ModuloBombas
         If EncBomb = True Then Exit Sub
 
         X = 85000
-        Y = 0
+        Y = 80.04
         Calcular()
         If EncBomb = True Then Exit Sub
 
@@ -3129,7 +3129,7 @@ Partial Module ModuloBombas
         If EncBomb = True Then Exit Sub
 
         X = 102500
-        Y = 108.94
+        Y = 128.35
         Calcular()
         If EncBomb = True Then Exit Sub
 
@@ -3208,12 +3208,12 @@ Partial Module ModuloBombas
         If EncBomb = True Then Exit Sub
 
         X = 35000
-        Y = 0
+        Y = 203.51
         Calcular()
         If EncBomb = True Then Exit Sub
 
         X = 40000
-        Y = 203.51
+        Y = 198.2
         Calcular()
         If EncBomb = True Then Exit Sub
 
@@ -3378,7 +3378,7 @@ Partial Module ModuloBombas
         If EncBomb = True Then Exit Sub
         '------------------ 13
         BombaTipo = "BF120S13"
-        ' BF120S13: 260.99 at X = 0 down to 117.78 at X = 120000. At X = 0 it is 21.12 above
+        ' BF120S13: 260.99 at X = 0 down to 111.3 at X = 120000. At X = 0 it is 21.12 above
         ' BF120S12.
         X = 0
         Y = 260.99
@@ -3566,22 +3566,22 @@ Partial Module ModuloBombas
         If EncBomb = True Then Exit Sub
 
         X = 112500
-        Y = 0
-        Calcular()
-        If EncBomb = True Then Exit Sub
-
-        X = 115000
         Y = 130.64
         Calcular()
         If EncBomb = True Then Exit Sub
 
+        X = 115000
+        Y = 124.21
+        Calcular()
+        If EncBomb = True Then Exit Sub
+
         X = 117500
-        Y = 0
+        Y = 117.78
         Calcular()
         If EncBomb = True Then Exit Sub
 
         X = 120000
-        Y = 117.78
+        Y = 111.3
         Calcular()
         If EncBomb = True Then Exit Sub
 
@@ -4013,7 +4013,7 @@ Partial Module ModuloBombas
         If EncBomb = True Then Exit Sub
 
         X = 5000
-        Y = 17.14
+        Y = 316.92
         Calcular()
         If EncBomb = True Then Exit Sub
 

@@ -238,7 +238,7 @@ Partial Module ModuloBombas
         Calcular()
         If EncBomb = True Then Exit Sub
         X = 8000
-        Y = 35.1
+        Y = 31.9
         Calcular()
         If EncBomb = True Then Exit Sub
         X = 8500

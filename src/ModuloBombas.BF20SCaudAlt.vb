@@ -400,7 +400,7 @@ Partial Module ModuloBombas
         X = 11000 : Y = 66.34
         Calcular()
         If EncBomb = True Then Exit Sub
-        X = 12000 : Y = 60.39
+        X = 12000 : Y = 63.37
         Calcular()
         If EncBomb = True Then Exit Sub
         X = 13000 : Y = 60.39

@@ -227,7 +227,7 @@ Partial Module ModuloBombas
         Calcular()
         If EncBomb = True Then Exit Sub
         X = 1000
-        Y = 27.96
+        Y = 45.72
         Calcular()
         If EncBomb = True Then Exit Sub
         X = 2000

@@ -33,7 +33,7 @@ Partial Module ModuloBombas
         Calcular() : If EncBomb = True Then Exit Sub
         X = 3000 : Y = 25.11
         Calcular() : If EncBomb = True Then Exit Sub
-        X = 3500 : Y = 32.32
+        X = 3500 : Y = 22.8
         Calcular() : If EncBomb = True Then Exit Sub
         X = 4000 : Y = 20.48
         Calcular() : If EncBomb = True Then Exit Sub

@@ -1129,7 +1129,7 @@ Partial Module ModuloBombas
         Calcular()
         If EncBomb = True Then Exit Sub
         X = 15000
-        Y = 209.16
+        Y = 216.92
         Calcular()
         If EncBomb = True Then Exit Sub
         X = 20000

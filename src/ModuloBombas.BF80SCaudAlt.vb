@@ -2669,7 +2669,7 @@ Partial Module ModuloBombas
             Exit Sub
         End If
         X = 27500
-        Y = 250.51
+        Y = 220.39
         Calcular()
         If EncBomb Then
             Exit Sub

@@ -588,7 +588,7 @@ Partial Module ModuloBombas
         End If
 
         X = 500
-        Y = 0
+        Y = 96.01
         Calcular()
         If EncBomb Then
             Exit Sub

@@ -1314,7 +1314,7 @@ Module ModuloPesquisa
         Y = 27.8
         CalcRend()
         X = 2000
-        Y = 23.2
+        Y = 33.2
         CalcRend()
         X = 2500
         Y = 38.6

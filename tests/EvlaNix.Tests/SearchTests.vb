@@ -240,6 +240,46 @@ Public Class SearchTests
         Assert.Equal({heads(first), heads(second), heads(third)}, {MelhorAlturaOpçãoReal1, MelhorAlturaOpçãoReal2, MelhorAlturaOpçãoReal3})
     End Sub
 
+    ''' <summary>
+    ''' A family's walk takes the first model whose curve, on the segment that ends at the flow, passes just under
+    ''' the head: one point of each curve that its neighbours, its sister models and the data sheets place.
+    ''' </summary>
+    <Theory>
+    <InlineData("BF21SCaudAlt", 1000, "45.8", "BF21S5")>
+    <InlineData("BF60SCaudAlt", 15000, "217", "BF60S18")>
+    <InlineData("BF80SCaudAlt", 27500, "220.5", "BF80S17")>
+    <InlineData("BF120SCaudAlt", 85000, "80.1", "BF120S6")>
+    <InlineData("BF14VCaudAlt", 8000, "32", "BF14V4")>
+    <InlineData("BF9VCaudAlt", 500, "96.5", "BF9V10")>
+    <InlineData("BF5_5SCaudAlt", 3500, "22.9", "BF5.5S5")>
+    <InlineData("BF20SCaudAlt", 12000, "63.5", "BF20S14")>
+    <InlineData("BF120SCaudAlt", 35000, "203.6", "BF120S12")>
+    <InlineData("BF120SCaudAlt", 40000, "198.3", "BF120S12")>
+    <InlineData("BF120SCaudAlt", 112500, "130.7", "BF120S13")>
+    <InlineData("BF120SCaudAlt", 115000, "124.3", "BF120S13")>
+    <InlineData("BF120SCaudAlt", 117500, "117.9", "BF120S13")>
+    <InlineData("BF120SCaudAlt", 120000, "111.4", "BF120S13")>
+    <InlineData("BF120SCaudAlt", 5000, "317", "BF120S16")>
+    <InlineData("BF120SCaudAlt", 102500, "128.4", "BF120S11")>
+    <InlineData("BF120SCaudAlt", 90000, "70.6", "BF120S6*")>
+    <InlineData("BF120SCaudAlt", 110000, "52.5", "BF120S6*")>
+    Public Sub EachWalkTakesTheModelWhoseCurvePassesThePoint(walk As String, flow As Integer, head As String, model As String)
+        MelhorBombaOpção1 = "" : MelhorBombaOpção2 = "" : MelhorBombaOpção3 = ""
+        EncBomb = False : Caud = flow : Alt = CDec(Val(head))
+        GetType(ModuloBombas).GetMethod(walk, BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(Nothing, Nothing)
+        Assert.Equal(model, MelhorBombaOpção1)
+    End Sub
+
+    ''' <summary>At 2000 l/h each option gets its family's efficiency there: BF10S 33.2, BF5.5S 37.8, BF4S 42.9 %.</summary>
+    <Fact>
+    Public Sub EachOptionGetsItsFamilysEfficiencyAtTheFlow()
+        Dim f As frmBombas = Start()
+        Caud = 2000
+        MelhorBombaOpção1 = "BF10S6" : MelhorBombaOpção2 = "BF5.5S8" : MelhorBombaOpção3 = "BF4S10"
+        f.AtribuirOrdem()
+        Assert.Equal({33.2D, 37.8D, 42.9D}, {Ef1, Ef2, Ef3})
+    End Sub
+
 End Class
 
 ''' <summary>Entry point of the test assembly for ExitEndsTheProgram: prints Label30's caption, then clicks it.</summary>
