@@ -45,8 +45,8 @@ Partial Public Class frmBombas
             LabPeso = " 9,1 kg"
         End If
         If BombaTipo = "BF21S6" Then
-            LabHmax = " 29.7 m"
-            LabHmin = " 11.1 m"
+            LabHmax = " 48.1 m"
+            LabHmin = " 18.6 m"
             labHp = " 5.0 Hp "
             Labkw = " 3.7 Kw "
             LabHBomb = " 515 mm"
@@ -126,7 +126,7 @@ Partial Public Class frmBombas
         End If
         If BombaTipo = "BF21S22" Then
             LabHmax = " 183.4 m"
-            LabHmin = " 43.1 m"
+            LabHmin = " 73.1 m"
             labHp = " 15 Hp "
             Labkw = " 11 Kw "
             LabHBomb = " 1258 mm"

@@ -755,7 +755,7 @@ Partial Public Class frmBombas
             LabPeso = " 12.0 kg"
         End If
         If BombaTipo = "BF1.5S68" Then
-            LabHmax = " 227.5 m"
+            LabHmax = " 327.5 m"
             LabHmin = " 140.6 m"
             labHp = " 3.0 Hp "
             Labkw = " 2.2 Kw "

@@ -101,6 +101,20 @@ Public Class ChartTests
         Assert.False(Perto(f.Pic1.Image, 2 * 300 / 4, 451 - 80 * 451 / 420, Color.Red))
     End Sub
 
+    ''' <summary>A data sheet gives its model's heads at the family's end flows (BF1.5S: 200 and 1500 l/h; BF21S: 10000 and 21000 l/h).</summary>
+    <Theory>
+    <InlineData("lbl1_Click", "lbl10_Click", "BF1.5S68", " 327.5 m", " 140.6 m")>
+    <InlineData("lbl8_Click", "lbl4_Click", "BF21S6", " 48.1 m", " 18.6 m")>
+    <InlineData("lbl8_Click", "lbl12_Click", "BF21S22", " 183.4 m", " 73.1 m")>
+    Public Sub DataSheetGivesTheModelsHeadsAtTheFamilysEndFlows(Familia As String, Modelo As String, Nome As String, Hmax As String, Hmin As String)
+        Dim f As frmBombas = Inicio(False)
+        Run(f, Familia, f, EventArgs.Empty)
+        Run(f, Modelo, f, EventArgs.Empty)
+        Assert.Equal(Nome, f.Label4.Text)
+        Assert.EndsWith(Hmax, f.lblQminAlt.Text)
+        Assert.EndsWith(Hmin, f.lblQmaxAlt.Text)
+    End Sub
+
     <Fact>
     Public Sub SearchOptionShowsTheDutyPoint()
         Dim f As frmBombas = Inicio(False)
